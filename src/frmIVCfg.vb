@@ -1,0 +1,204 @@
+''' <summary>
+''' Dialog that reads the power-on output mode and the four slew rates from the instrument and
+''' writes each operator change straight back; the s* fields hold the last known value of each
+''' setting.
+''' </summary>
+Public Class frmIVCfg
+    Public oConn As frmVISAConn
+    Public oParent As MainForm1
+    Private sOutpMode As String
+    Private sVolSlewUp As String
+    Private sVolSlewDown As String
+    Private sCurrSlewUp As String
+    Private sCurrSlewDown As String
+    Private Sub frmIVCfg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        btnRefresh.Enabled = False
+        ' oParent must be set; the parameterless constructor leaves it Nothing, and Load would
+        ' then throw.
+        If oParent.bConnected Then
+            btnRefresh.Enabled = True
+            DoQryInit()
+            DoKeepSetting()
+        End If
+    End Sub
+    Public Sub InitForm()
+
+    End Sub
+    Private Sub DoQryInit()
+        ' load and initialize config from power supply
+        If oParent.bConnected Then
+            ' Query output mode
+            sOutpMode = oConn.getCmd(cmdQryOutpMode)
+            ' The reply may be a code "0" to "3" or the mode name; any other reply leaves the
+            ' current selection unchanged.
+            Select Case sOutpMode
+                Case "0", "CVHS"
+                    optCVHS.Checked = True
+                Case "1", "CCHS"
+                    optCCHS.Checked = True
+                Case "2", "CVLS"
+                    optCVLS.Checked = True
+                Case "3", "CCLS"
+                    optCCLS.Checked = True
+            End Select
+            ' Query Voltage Slew Rate
+            Dim r As New NationalInstruments.UI.Range(Val(oConn.getCmd(cmdQryVoltSlewRisMin)), Val(oConn.getCmd(cmdQryVoltSlewRisMax)))
+            ' The range must be set before the value because the control coerces to range, e.g. a
+            ' reply of 2 with limits 0.1 to 1 shows 1. Val gives 0 for a non-numeric limit reply.
+            rangeVolSlewUp.Range = r
+            sVolSlewUp = oConn.getCmd(cmdQryVoltSlewRis)
+            ' The reply string is converted implicitly to Double, so a non-numeric reply throws
+            ' InvalidCastException.
+            rangeVolSlewUp.Value = sVolSlewUp
+
+            r = New NationalInstruments.UI.Range(Val(oConn.getCmd(cmdQryVoltSlewFallMin)), Val(oConn.getCmd(cmdQryVoltSlewFallMax)))
+            rangeVolSlewDown.Range = r
+            sVolSlewDown = oConn.getCmd(cmdQryVoltSlewFall)
+            rangeVolSlewDown.Value = sVolSlewDown
+
+            ' Query Current Slew Rate
+            r = New NationalInstruments.UI.Range(Val(oConn.getCmd(cmdQryCurrSlewRisMin)), Val(oConn.getCmd(cmdQryCurrSlewRisMax)))
+            rangeCurrSlewUp.Range = r
+            sCurrSlewUp = oConn.getCmd(cmdQryCurrSlewRis)
+            rangeCurrSlewUp.Value = sCurrSlewUp
+
+            r = New NationalInstruments.UI.Range(Val(oConn.getCmd(cmdQryCurrSlewFallMin)), Val(oConn.getCmd(cmdQryCurrSlewFallMax)))
+            rangeCurrSlewDown.Range = r
+            sCurrSlewDown = oConn.getCmd(cmdQryCurrSlewFall)
+            rangeCurrSlewDown.Value = sCurrSlewDown
+
+        End If
+    End Sub
+
+    Private Sub btnRefresh_Click( _
+                ByVal sender As System.Object, _
+                ByVal e As System.EventArgs) _
+                Handles btnRefresh.Click
+        DoQryInit()
+    End Sub
+
+    Private Sub btnOK_Click( _
+            ByVal sender As System.Object, _
+            ByVal e As System.EventArgs) _
+            Handles btnOK.Click
+        ' The form is hidden, not closed, so the same instance and its fields are kept for the
+        ' next show.
+        Me.Hide()
+        oParent.Activate()
+    End Sub
+
+    Private Sub optCVHS_CheckedChanged( _
+                ByVal sender As System.Object, _
+                ByVal e As System.EventArgs) _
+                Handles optCVHS.CheckedChanged
+        ' The mode is sent only while the form is visible, so Checked set from code on a hidden
+        ' form is not written back.
+        If Me.Visible Then
+            oConn.sendCmd(cmdSetOutpMode & " " & "CVHS")
+            sOutpMode = "0"
+        End If
+    End Sub
+
+    Private Sub optCCHS_CheckedChanged( _
+                    ByVal sender As System.Object, _
+                    ByVal e As System.EventArgs) _
+                    Handles optCCHS.CheckedChanged
+        If Me.Visible Then
+            oConn.sendCmd(cmdSetOutpMode & " " & "CCHS")
+            sOutpMode = "1"
+        End If
+    End Sub
+
+    Private Sub optCVLS_CheckedChanged( _
+                    ByVal sender As System.Object, _
+                    ByVal e As System.EventArgs) _
+                    Handles optCVLS.CheckedChanged
+        If Me.Visible Then
+            oConn.sendCmd(cmdSetOutpMode & " " & "CVLS")
+            sOutpMode = "2"
+        End If
+    End Sub
+
+    Private Sub optCCLS_CheckedChanged( _
+                    ByVal sender As System.Object, _
+                    ByVal e As System.EventArgs) _
+                    Handles optCCLS.CheckedChanged
+        If Me.Visible Then
+            oConn.sendCmd(cmdSetOutpMode & " " & "CCLS")
+            sOutpMode = "3"
+        End If
+    End Sub
+
+    Private Sub rangeVolSlewUp_AfterChangeValue( _
+                    ByVal sender As System.Object, _
+                    ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) _
+                    Handles rangeVolSlewUp.AfterChangeValue
+        ' No separator is added here, unlike the mode commands, so the command constant must carry
+        ' its own. There is no Visible check, so any change that raises this event is sent.
+        oConn.sendCmd(cmdSetVoltSlewRis & rangeVolSlewUp.Value.ToString)
+        sVolSlewUp = rangeVolSlewUp.Value.ToString
+    End Sub
+
+    Private Sub rangeVolSlewDown_AfterChangeValue(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeVolSlewDown.AfterChangeValue
+        oConn.sendCmd(cmdSetVoltSlewFall & rangeVolSlewDown.Value.ToString)
+        sVolSlewDown = rangeVolSlewDown.Value.ToString
+    End Sub
+
+    Private Sub rangeCurrSlewUp_AfterChangeValue(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeCurrSlewUp.AfterChangeValue
+        oConn.sendCmd(cmdSetCurrSlewRis & rangeCurrSlewUp.Value.ToString)
+        sCurrSlewUp = rangeCurrSlewUp.Value.ToString
+    End Sub
+
+    Private Sub rangeCurrSlewDown_AfterChangeValue(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeCurrSlewDown.AfterChangeValue
+        oConn.sendCmd(cmdSetCurrSlewFall & rangeCurrSlewDown.Value.ToString)
+        sCurrSlewDown = rangeCurrSlewDown.Value.ToString
+    End Sub
+
+    Public Sub New()
+        ' This call must be the first statement in the method
+        InitializeComponent()
+    End Sub
+
+    Public Sub New(ByVal oForm As MainForm1, ByVal oConnection As frmVISAConn)
+        oParent = oForm
+        oConn = oConnection
+        InitializeComponent()
+
+    End Sub
+    ''' <summary>
+    ''' The codes match DoQryInit, and CCLS is assumed when no option is checked.
+    ''' </summary>
+    Private Sub DoKeepSetting()
+        ' keep setting before refreshing from control
+        If optCVHS.Checked Then
+            sOutpMode = "0"
+        ElseIf optCCHS.Checked Then
+            sOutpMode = "1"
+        ElseIf optCVLS.Checked Then
+            sOutpMode = "2"
+        Else
+            sOutpMode = "3"
+        End If
+
+        sVolSlewUp = rangeVolSlewUp.Value
+        sVolSlewDown = rangeVolSlewDown.Value
+        sCurrSlewUp = rangeCurrSlewUp.Value
+        sCurrSlewDown = rangeCurrSlewDown.Value
+    End Sub
+    ''' <summary>
+    ''' Any code other than "0" to "2", including an empty one, selects CCLS.
+    ''' </summary>
+    Private Sub ReloadOuputMode()
+        ' refresh output mode for previous and current setting
+        If sOutpMode = "0" Then
+            optCVHS.Checked = True
+        ElseIf sOutpMode = "1" Then
+            optCCHS.Checked = True
+        ElseIf sOutpMode = "2" Then
+            optCVLS.Checked = True
+        Else
+            optCCLS.Checked = True
+        End If
+
+    End Sub
+End Class

@@ -1,0 +1,97 @@
+' Test helpers: every test body runs on one UI thread, which pumps messages while it waits; modal
+' dialogs and message boxes that the program opens are answered from a timer on that thread.
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Friend Module Ui
+    ''' <summary>The button a message box gets clicked on; "OK" where it has no such button.</summary>
+    Friend MessageAnswer As String
+    ''' <summary>The texts of the message boxes answered during the test.</summary>
+    Friend ReadOnly Messages As New List(Of String)
+    Private ReadOnly pending As New List(Of Func(Of Form, Boolean))
+    Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly uiThread As Thread = StartUiThread()
+
+    Private Function StartUiThread() As Thread
+        Dim t As New Thread(Sub()
+                                Dim answering As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+                                AddHandler answering.Tick, AddressOf AnswerDialogs
+                                For Each action As Action In work.GetConsumingEnumerable()
+                                    action()
+                                Next
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>Runs a test body on the UI thread, then closes every form it left open.</summary>
+    Friend Sub Run(body As Action)
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Using done As New ManualResetEventSlim()
+            work.Add(Sub()
+                         MessageAnswer = "Yes"
+                         Messages.Clear()
+                         pending.Clear()
+                         Try
+                             body()
+                         Catch ex As Exception
+                             failure = ExceptionDispatchInfo.Capture(ex)
+                         End Try
+                         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                             f.Close()
+                             f.Dispose()
+                         Next
+                         done.Set()
+                     End Sub)
+            done.Wait()
+        End Using
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    Friend Sub Pump(milliseconds As Integer)
+        Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
+        Do
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop While Date.Now < until
+    End Sub
+
+    Friend Sub WaitFor(condition As Func(Of Boolean), what As String)
+        Dim until As Date = Date.Now.AddSeconds(15)
+        Do Until condition()
+            If Date.Now > until Then Throw New TimeoutException("Waited in vain for " & what)
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop
+    End Sub
+
+    ''' <summary>Runs the action on the next form of type T that shows, inside the loop that shows it.</summary>
+    Friend Sub WhenShown(Of T As Form)(action As Action(Of T))
+        pending.Add(Function(f)
+                        If TypeOf f IsNot T Then Return False
+                        action(DirectCast(f, T))
+                        Return True
+                    End Function)
+    End Sub
+
+    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Visible).ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                Dim buttons As List(Of Button) = f.Controls.OfType(Of Button)().ToList()
+                Dim answer As Button = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = MessageAnswer), buttons.First(Function(b) b.Text.Replace("&", "") = "OK"))
+                answer.PerformClick()
+                Return
+            End If
+            Dim handler As Func(Of Form, Boolean) = pending.FirstOrDefault(Function(p) p(f))
+            If handler IsNot Nothing Then
+                pending.Remove(handler)
+                Return
+            End If
+        Next
+    End Sub
+End Module

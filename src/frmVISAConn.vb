@@ -55,7 +55,7 @@ Public Class frmVISAConn
 
         DialogResult = Windows.Forms.DialogResult.OK
 
-        Me.Close()
+        btnOK_Click(sender, e)
     End Sub
 
     Private Sub availableResourcesListBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles availableResourcesListBox.SelectedIndexChanged

@@ -78,6 +78,41 @@ Friend Module Ui
                     End Function)
     End Sub
 
+    ''' <summary>A control of a form by its name, where the form keeps it private.</summary>
+    Friend Function Find(Of T As Control)(owner As Control, name As String) As T
+        Return DirectCast(owner.Controls.Find(name, True).Single(), T)
+    End Function
+
+    Friend Sub Click(owner As Control, name As String)
+        Find(Of Button)(owner, name).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Starts the main window and connects it as a user does: Connect Config, Find Device, a
+    ''' resource, then OK. The supply is first put back to its output off with no trip, then given
+    ''' the setup commands, through the dialog's session.
+    ''' </summary>
+    Friend Function Connect(Optional resource As String = "ASRL3::INSTR", Optional setup As String() = Nothing) As MainForm1
+        Dim main As New MainForm1()
+        main.Show()
+        main.btnConnCfg.PerformClick()
+        Click(main.oConn, "openSessionButton")
+        Find(Of ListBox)(main.oConn, "availableResourcesListBox").SelectedItem = resource
+        For Each command As String In {"OUTP 0", "VOLT 0", "VOLT:PROT 33", "OUTP:PROT:CLE"}.Concat(If(setup, {}))
+            main.oConn.sendCmd(command)
+        Next
+        Click(main.oConn, "btnOK")
+        WaitFor(Function() main.Text.EndsWith(" Connected"), "the main window to connect")
+        Return main
+    End Function
+
+    ''' <summary>A key pressed in a control: its KeyDown, then its KeyPress.</summary>
+    Friend Sub Press(target As Control, key As Keys)
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        GetType(Control).GetMethod("OnKeyDown", flags).Invoke(target, {New KeyEventArgs(key)})
+        GetType(Control).GetMethod("OnKeyPress", flags).Invoke(target, {New KeyPressEventArgs(ChrW(key))})
+    End Sub
+
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Visible).ToList()
             If f.GetType().Name = "MessageBoxForm" Then

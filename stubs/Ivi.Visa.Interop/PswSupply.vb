@@ -1,6 +1,6 @@
 ' The simulated PSW supply behind the VISA stand-in (Visa.vb): one per process, reached by every
 ' resource name, keeping its state while the program runs. Start values, limits and fixed replies
-' come from PswSupply.txt beside this assembly.
+' come from PswSupply.txt, built into this assembly.
 Imports System.Globalization
 Imports System.IO
 
@@ -10,11 +10,10 @@ Friend Class PswSupply
     Private Shared ReadOnly OutputModes As String() = {"CVHS", "CCHS", "CVLS", "CCLS"}
     ''' <summary>Keyed by short header, or by short header, a space and a parameter ("VOLT MAX").</summary>
     Private ReadOnly values As New Dictionary(Of String, String)
-    Private tripped As Boolean
 
     Private Sub New()
-        Dim dataFile As String = Path.Combine(Path.GetDirectoryName(GetType(PswSupply).Assembly.Location), "PswSupply.txt")
-        For Each line As String In File.ReadAllLines(dataFile)
+        Dim data As String = New StreamReader(GetType(PswSupply).Assembly.GetManifestResourceStream("PswSupply.txt")).ReadToEnd()
+        For Each line As String In data.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
             Dim equals As Integer = line.IndexOf("="c)
             If equals > 0 AndAlso Not line.StartsWith("#") Then
                 Dim header As String() = line.Substring(0, equals).Split(" "c)
@@ -65,7 +64,6 @@ Friend Class PswSupply
             Case "MEAS:VOLT" : Return If(OutputOn, values("VOLT"), "0")
             Case "MEAS:CURR" : Return "0"
             Case "STAT:OPER:COND" : Return If(OutputOn, "256", "0")
-            Case "STAT:QUES:COND" : Return If(tripped, "1", "0")
             Case "PROG:STAT" : Return values("PROG:STAT") & ",""" & values("PROG:NAME") & """"
             Case "MEM:STAT" : Return If(values.TryGetValue(Key(header, parameters), reply), reply, "0")
         End Select
@@ -77,7 +75,7 @@ Friend Class PswSupply
     Private Sub Apply(header As String, parameters As String())
         Select Case header
             Case "OUTP:PROT:CLE"
-                tripped = False
+                values("STAT:QUES:COND") = "0"
             Case "OUTP:MODE"
                 Dim mode As Integer = Array.IndexOf(OutputModes, parameters(0).ToUpperInvariant())
                 values(header) = If(mode < 0, parameters(0), mode.ToString())
@@ -88,10 +86,11 @@ Friend Class PswSupply
             Case Else
                 values(header) = String.Join(",", parameters)
         End Select
-        ' Over-voltage protection: the output may not stay on above the protection level.
+        ' Over-voltage protection: the output may not stay on above the protection level; the trip
+        ' sets bit 0 of the questionable condition until OUTP:PROT:CLE.
         If OutputOn AndAlso Number("VOLT") > Number("VOLT:PROT") Then
             values("OUTP") = "0"
-            tripped = True
+            values("STAT:QUES:COND") = "1"
         End If
     End Sub
 End Class

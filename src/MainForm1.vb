@@ -414,7 +414,7 @@ Public Class MainForm1
                         ' Call error handling form
                         Dim iVal As Integer = sErrMsg
                         ' Each step takes the low bit, then moves the remaining value down by a
-                        ' division. Every tested bit that is set opens its own modal error dialog
+                        ' division (an integer one where bits are skipped). Every tested bit that is set opens its own modal error dialog
                         ' with the mode number beside it, so several set bits give several dialogs
                         ' one after another.
                         Dim iRet As Integer = iVal Mod 2
@@ -426,7 +426,7 @@ Public Class MainForm1
                         If iRet = 1 Then
                             CallCleanErrForm(2)
                         End If
-                        iVal = (iVal - iRet) / 4
+                        iVal = (iVal - iRet) \ 4
                         iRet = iVal Mod 2
                         If iRet = 1 Then
                             CallCleanErrForm(5)
@@ -436,7 +436,7 @@ Public Class MainForm1
                         If iRet = 1 Then
                             CallCleanErrForm(3)
                         End If
-                        iVal = (iVal - iRet) / 16
+                        iVal = (iVal - iRet) \ 16
                         iRet = iVal Mod 2
                         If iRet = 1 Then
                             CallCleanErrForm(1)
@@ -446,7 +446,7 @@ Public Class MainForm1
                         If iRet = 1 Then
                             CallCleanErrForm(2)
                         End If
-                        iVal = (iVal - iRet) / 4
+                        iVal = (iVal - iRet) \ 4
                         iRet = iVal Mod 2
                         If iRet = 1 Then
                             CallCleanErrForm(4)

@@ -10,7 +10,7 @@ Public Class ConnectTests
                    Assert.Equal("33.000", main.rangeOVP.Text)
                    Assert.True(main.TimerQuery.Enabled)
 
-                   main.btnConnCfg.PerformClick()
+                   Ui.ConnectConfig(main)
                    Ui.Click(main.oConn, "closeSessionButton")
                    Ui.Click(main.oConn, "btnCancel")
                    Ui.WaitFor(Function() main.Text.EndsWith(" Disconnected"), "the main window to disconnect")
@@ -21,9 +21,8 @@ Public Class ConnectTests
     <Fact>
     Public Sub J2_WrongNameShowsAnErrorAndDoesNotConnect()
         Ui.Run(Sub()
-                   Dim main As New MainForm1()
-                   main.Show()
-                   main.btnConnCfg.PerformClick()
+                   Dim main As MainForm1 = Ui.Start()
+                   Ui.ConnectConfig(main)
                    Dim name As TextBox = Ui.Find(Of TextBox)(main.oConn, "visaResourceNameTextBox")
                    name.Text = "ASRL9::INSTR"
                    Ui.Press(name, Keys.Enter)
@@ -46,15 +45,14 @@ Public Class ConnectTests
     <Fact>
     Public Sub J2_DoubleClickedResourceLeavesTheDialogReusable()
         Ui.Run(Sub()
-                   Dim main As New MainForm1()
-                   main.Show()
-                   main.btnConnCfg.PerformClick()
+                   Dim main As MainForm1 = Ui.Start()
+                   Ui.ConnectConfig(main)
                    Ui.Click(main.oConn, "openSessionButton")
                    Dim list As ListBox = Ui.Find(Of ListBox)(main.oConn, "availableResourcesListBox")
                    list.SelectedItem = "ASRL3::INSTR"
                    GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
                    Ui.WaitFor(Function() main.Text.EndsWith(" Connected"), "the main window to connect")
-                   main.btnConnCfg.PerformClick()
+                   Ui.ConnectConfig(main)
                    Assert.True(main.oConn.Visible)
                End Sub)
     End Sub
@@ -63,7 +61,7 @@ Public Class ConnectTests
     Public Sub J3_TypedQueryShowsTheReply()
         Ui.Run(Sub()
                    Dim main As MainForm1 = Ui.Connect(setup:={"VOLT 2.5"})
-                   main.btnConnCfg.PerformClick()
+                   Ui.ConnectConfig(main)
                    Dim write As TextBox = Ui.Find(Of TextBox)(main.oConn, "writeTextBox")
                    Dim read As TextBox = Ui.Find(Of TextBox)(main.oConn, "readTextBox")
                    write.Text = "volt?\n"
@@ -79,9 +77,8 @@ Public Class ConnectTests
     <Fact>
     Public Sub J4_EditedResourceStringIsProbedAgain()
         Ui.Run(Sub()
-                   Dim main As New MainForm1()
-                   main.Show()
-                   main.btnConnCfg.PerformClick()
+                   Dim main As MainForm1 = Ui.Start()
+                   Ui.ConnectConfig(main)
                    Ui.Click(main.oConn, "openSessionButton")
                    Dim name As TextBox = Ui.Find(Of TextBox)(main.oConn, "visaResourceNameTextBox")
                    name.Text = "ASRL9::INSTR"

@@ -63,7 +63,7 @@ Friend Module Ui
     Friend Sub WaitFor(condition As Func(Of Boolean), what As String)
         Dim until As Date = Date.Now.AddSeconds(15)
         Do Until condition()
-            If Date.Now > until Then Throw New TimeoutException("Waited in vain for " & what)
+            If Date.Now > until Then Throw New TimeoutException("Waited in vain for " & what & "; messages: " & String.Join(" / ", Messages))
             Application.DoEvents()
             Thread.Sleep(5)
         Loop
@@ -83,6 +83,22 @@ Friend Module Ui
         Return DirectCast(owner.Controls.Find(name, True).Single(), T)
     End Function
 
+    ''' <summary>Shows a new main window and waits until it is the active window.</summary>
+    Friend Function Start() As MainForm1
+        Dim main As New MainForm1()
+        main.Show()
+        WaitFor(Function() Form.ActiveForm Is main, "the main window to be active")
+        Pump(300)
+        Return main
+    End Function
+
+    ''' <summary>Opens the connect dialog and waits, as a user does, until it is the active window.</summary>
+    Friend Sub ConnectConfig(main As MainForm1)
+        main.btnConnCfg.PerformClick()
+        WaitFor(Function() Form.ActiveForm Is main.oConn, "the connect dialog to be active")
+        Pump(300)
+    End Sub
+
     Friend Sub Click(owner As Control, name As String)
         Find(Of Button)(owner, name).PerformClick()
     End Sub
@@ -93,9 +109,8 @@ Friend Module Ui
     ''' the setup commands, through the dialog's session.
     ''' </summary>
     Friend Function Connect(Optional resource As String = "ASRL3::INSTR", Optional setup As String() = Nothing) As MainForm1
-        Dim main As New MainForm1()
-        main.Show()
-        main.btnConnCfg.PerformClick()
+        Dim main As MainForm1 = Start()
+        ConnectConfig(main)
         Click(main.oConn, "openSessionButton")
         Find(Of ListBox)(main.oConn, "availableResourcesListBox").SelectedItem = resource
         For Each command As String In {"OUTP 0", "VOLT 0", "VOLT:PROT 33", "OUTP:PROT:CLE"}.Concat(If(setup, {}))

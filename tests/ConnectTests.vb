@@ -82,12 +82,14 @@ Public Class ConnectTests
                    Ui.Click(main.oConn, "openSessionButton")
                    Dim name As TextBox = Ui.Find(Of TextBox)(main.oConn, "visaResourceNameTextBox")
                    name.Text = "ASRL9::INSTR"
+                   Dim given As String = Nothing
                    Ui.WhenShown(Of FrmGPIBCfg)(Sub(edit)
-                                                   Assert.Equal("ASRL9::INSTR", edit.txtResourceString.Text)
+                                                   given = edit.txtResourceString.Text
                                                    edit.txtResourceString.Text = "ASRL3::INSTR"
                                                    edit.btnOK.PerformClick()
                                                End Sub)
                    Ui.Click(main.oConn, "btnEditResource")
+                   Assert.Equal("ASRL9::INSTR", given)
                    Assert.Equal("ASRL3::INSTR", name.Text)
                    Assert.True(main.oConn.bDevConnected)
                End Sub)

@@ -10,7 +10,7 @@ Friend Module Ui
     Friend MessageAnswer As String
     ''' <summary>The texts of the message boxes answered during the test.</summary>
     Friend ReadOnly Messages As New List(Of String)
-    Private ReadOnly pending As New List(Of Func(Of Form, Boolean))
+    Private ReadOnly pending As New List(Of KeyValuePair(Of Type, Action(Of Form)))
     Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
     Private ReadOnly uiThread As Thread = StartUiThread()
 
@@ -71,11 +71,7 @@ Friend Module Ui
 
     ''' <summary>Runs the action on the next form of type T that shows, inside the loop that shows it.</summary>
     Friend Sub WhenShown(Of T As Form)(action As Action(Of T))
-        pending.Add(Function(f)
-                        If TypeOf f IsNot T Then Return False
-                        action(DirectCast(f, T))
-                        Return True
-                    End Function)
+        pending.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) action(DirectCast(f, T))))
     End Sub
 
     ''' <summary>A control of a form by its name, where the form keeps it private.</summary>
@@ -137,9 +133,12 @@ Friend Module Ui
                 answer.PerformClick()
                 Return
             End If
-            Dim handler As Func(Of Form, Boolean) = pending.FirstOrDefault(Function(p) p(f))
-            If handler IsNot Nothing Then
+            ' Run from the dialog's own loop, not from this tick, so that the message boxes the action
+            ' opens are answered too.
+            Dim handler As KeyValuePair(Of Type, Action(Of Form)) = pending.FirstOrDefault(Function(p) p.Key Is f.GetType())
+            If handler.Key IsNot Nothing Then
                 pending.Remove(handler)
+                f.BeginInvoke(handler.Value, f)
                 Return
             End If
         Next

@@ -1,0 +1,123 @@
+Public Class ConfigTests
+    <Fact>
+    Public Sub J9_PowerOnConfigShowsTheSettingsAndSendsAChange()
+        Ui.Run(Sub()
+                   Dim main As MainForm1 = Ui.Connect(setup:={"SYST:CONF:OUTP:PON 1", "SYST:CONF:MSL 3"})
+                   Dim shown As Boolean
+                   Ui.WhenShown(Of frmPowerCfg)(Sub(f)
+                                                    shown = f.rdoPwrOn.Checked AndAlso f.rdoSP.Checked
+                                                    ' The restart question is answered Yes, so the change is sent.
+                                                    f.rdoPwrOff.PerformClick()
+                                                    ' Not OK: it reboots the supply and ends the program.
+                                                    f.Hide()
+                                                End Sub)
+                   main.btnPwrOnCfg.PerformClick()
+                   Assert.True(shown)
+                   Assert.Contains("Need Restart PSW and Exit application!", Ui.Messages)
+                   Assert.Equal("0", main.oConn.getCmd("SYST:CONF:OUTP:PON?"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J9_ChangeIsRefusedWhileTheOutputIsOn()
+        Ui.Run(Sub()
+                   Dim main As MainForm1 = Ui.Connect(setup:={"SYST:CONF:OUTP:PON 1"})
+                   Dim restored As Boolean
+                   Ui.WhenShown(Of frmPowerCfg)(Sub(f)
+                                                    main.swOutput.Value = True
+                                                    f.rdoPwrOff.PerformClick()
+                                                    restored = f.rdoPwrOn.Checked
+                                                    f.Hide()
+                                                End Sub)
+                   main.btnPwrOnCfg.PerformClick()
+                   Assert.True(restored)
+                   Assert.Empty(Ui.Messages)
+                   Assert.Equal("1", main.oConn.getCmd("SYST:CONF:OUTP:PON?"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J10_LanConfigShowsTheAddressesAndSendsOnlyValidOnes()
+        Ui.Run(Sub()
+                   Dim main As MainForm1 = Ui.Connect(setup:={"SYST:COMM:LAN:DHCP 0", "SYST:COMM:ENAB SOCK,1"})
+                   Dim shown As String = Nothing
+                   Ui.WhenShown(Of frmLANCfg)(Sub(f)
+                                                  shown = f.txtMACAddr.Text & " " & f.txtIPAddr.Text & " " & f.txtGateway.Text
+                                                  For Each address As String In {"127.0.0", "127.0.0.300", "127.0.0.2"}
+                                                      f.txtIPAddr.Text = address
+                                                      Ui.Press(f.txtIPAddr, Keys.Enter)
+                                                      Ui.WaitFor(Function() Ui.Messages.Count >= 1 Or address = "127.0.0.2", "the address check")
+                                                      If address <> "127.0.0.2" Then Assert.Equal("127.0.0.1", main.oConn.getCmd("SYST:COMM:LAN:IPAD?"))
+                                                      Ui.Messages.Clear()
+                                                  Next
+                                                  f.rdoDHCPEnable.PerformClick()
+                                                  f.rdoSocketDisable.PerformClick()
+                                                  f.Button1.PerformClick()
+                                              End Sub)
+                   main.btnLANCfg.PerformClick()
+                   Assert.Equal("00-00-00-00-00-01 127.0.0.1 127.0.0.1", shown)
+                   Assert.Equal("127.0.0.2", main.oConn.getCmd("SYST:COMM:LAN:IPAD?"))
+                   Assert.Equal("1", main.oConn.getCmd("SYST:COMM:LAN:DHCP?"))
+                   Assert.Equal("0", main.oConn.getCmd("SYST:COMM:ENAB? SOCK"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J11_OutputModeAndSlewRatesAreSent()
+        Ui.Run(Sub()
+                   Dim main As MainForm1 = Ui.Connect(setup:={"OUTP:MODE CVHS"})
+                   Ui.WhenShown(Of frmIVCfg)(Sub(f)
+                                                 f.optCVLS.PerformClick()
+                                                 ' Beyond the supply's maximum of 60, so held to it.
+                                                 f.rangeVolSlewUp.Text = "100"
+                                                 Ui.Press(f.rangeVolSlewUp, Keys.Enter)
+                                                 f.btnOK.PerformClick()
+                                             End Sub)
+                   main.btnIVCfg.PerformClick()
+                   Assert.Equal("2", main.oConn.getCmd("OUTP:MODE?"))
+                   Assert.Equal("60", main.oConn.getCmd("VOLT:SLEW:RIS?"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J12_OnDelayIsSent()
+        Ui.Run(Sub()
+                   Dim main As MainForm1 = Ui.Connect(setup:={"OUTP:DEL:ON 0"})
+                   Ui.WhenShown(Of frmOutputDelayCfg)(Sub(f)
+                                                          f.rangeOnDelay.Text = "1.5"
+                                                          Ui.Press(f.rangeOnDelay, Keys.Enter)
+                                                          f.btnOK.PerformClick()
+                                                      End Sub)
+                   main.btnOuputDelayCfg.PerformClick()
+                   Assert.Equal("1.5", main.oConn.getCmd("OUTP:DEL:ON?"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J13_SystemInformationShowsTheEightFields()
+        Ui.Run(Sub()
+                   Dim main As MainForm1 = Ui.Connect()
+                   Dim fields As String() = Nothing
+                   Ui.WhenShown(Of frmSysInfo)(Sub(f)
+                                                   fields = {f.txtModule.Text, f.txtSerial.Text, f.txtFirmwareVer.Text, f.txtKeyboardVer.Text, f.txtAnalogCtrlVer.Text, f.txtKernelBuild.Text, f.txtTestCmdVer.Text, f.txtSoftwareVer.Text}
+                                                   f.Button1.PerformClick()
+                                               End Sub)
+                   main.btnSysInfo.PerformClick()
+                   Assert.Equal(main.oConn.getCmd("SYST:INF?").Split(","c), fields)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J14_AboutShowsTheVersions()
+        Ui.Run(Sub()
+                   Dim main As MainForm1 = Ui.Connect()
+                   Dim text As String = Nothing
+                   Ui.WhenShown(Of AboutBoxPSW)(Sub(f)
+                                                    text = f.lblAppVersion.Text & " " & f.lblFirmwareVersion.Text
+                                                    f.btnOK.PerformClick()
+                                                End Sub)
+                   main.btnAbout.PerformClick()
+                   Assert.Equal("Application Version: 1.3.2.0 Firmware Version: 01.20", text)
+               End Sub)
+    End Sub
+End Class

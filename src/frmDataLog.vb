@@ -48,6 +48,7 @@ Public Class frmDataLog
 
     Private Sub frmDataLog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         cmbCapacity.Text = "20"
+        TimerChkOutput.Enabled = True
         DisplaySequnce = oParent.btnScriptEditor.Visible
         lblLoopNo.Text = ""
         lblSeqNo.Text = ""

@@ -10,7 +10,7 @@ Friend Module Ui
     Friend MessageAnswer As String
     ''' <summary>The texts of the message boxes answered during the test.</summary>
     Friend ReadOnly Messages As New List(Of String)
-    Private ReadOnly pending As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly pending As New List(Of Tuple(Of Func(Of Form, Boolean), Action(Of Form)))
     Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
     Private ReadOnly uiThread As Thread = StartUiThread()
 
@@ -71,7 +71,12 @@ Friend Module Ui
 
     ''' <summary>Runs the action on the next form of type T that shows, inside the loop that shows it.</summary>
     Friend Sub WhenShown(Of T As Form)(action As Action(Of T))
-        pending.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) action(DirectCast(f, T))))
+        pending.Add(Tuple.Create(Of Func(Of Form, Boolean), Action(Of Form))(Function(f) TypeOf f Is T, Sub(f) action(DirectCast(f, T))))
+    End Sub
+
+    ''' <summary>The same for a dialog of the framework's, known by its title.</summary>
+    Friend Sub WhenShown(title As String, action As Action(Of Form))
+        pending.Add(Tuple.Create(Of Func(Of Form, Boolean), Action(Of Form))(Function(f) f.Text = title, action))
     End Sub
 
     ''' <summary>A control of a form by its name, where the form keeps it private.</summary>
@@ -135,10 +140,10 @@ Friend Module Ui
             End If
             ' Run from the dialog's own loop, not from this tick, so that the message boxes the action
             ' opens are answered too.
-            Dim handler As KeyValuePair(Of Type, Action(Of Form)) = pending.FirstOrDefault(Function(p) p.Key Is f.GetType())
-            If handler.Key IsNot Nothing Then
+            Dim handler As Tuple(Of Func(Of Form, Boolean), Action(Of Form)) = pending.FirstOrDefault(Function(p) p.Item1(f))
+            If handler IsNot Nothing Then
                 pending.Remove(handler)
-                f.BeginInvoke(handler.Value, f)
+                f.BeginInvoke(handler.Item2, f)
                 Return
             End If
         Next

@@ -81,9 +81,9 @@ Public Class frmIVCfg
             ByVal sender As System.Object, _
             ByVal e As System.EventArgs) _
             Handles btnOK.Click
-        ' The form is hidden, not closed, so the same instance and its fields are kept for the
-        ' next show.
-        Me.Hide()
+        ' The result ends the dialog without disposing it, so the same instance and its fields are
+        ' kept for the next show. Hide() left the main window disabled under Mono.
+        Me.DialogResult = DialogResult.OK
         oParent.Activate()
     End Sub
 

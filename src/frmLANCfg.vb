@@ -87,10 +87,10 @@ Public Class frmLANCfg
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' The form is hidden, not closed, so the instance and its saved values are kept for the
-        ' next time it is shown. ControlBox is off, so this button is the only way to dismiss the
-        ' form.
-        Me.Hide()
+        ' The result ends the dialog without disposing it, so the instance and its saved values are
+        ' kept for the next time it is shown. ControlBox is off, so this button is the only way to
+        ' dismiss the form.
+        Me.DialogResult = DialogResult.OK
         oParent.Activate()
     End Sub
 

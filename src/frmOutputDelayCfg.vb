@@ -42,8 +42,8 @@ Public Class frmOutputDelayCfg
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        ' Hiding keeps this instance and its values for reuse.
-        Me.Hide()
+        ' Ending the dialog by its result keeps this instance and its values for reuse.
+        Me.DialogResult = DialogResult.OK
         oParent.Activate()
     End Sub
 

@@ -116,9 +116,9 @@ Public Class frmPowerCfg
             ' Reached only on the older-firmware branch, since End never returns.
             oConn.DevClose()
         End If
-        ' The dialog is hidden rather than closed, so its stored values and the bChanged flag
-        ' carry over to the next time it is shown.
-        Me.Hide()
+        ' The result ends the dialog without disposing it, so its stored values and the bChanged
+        ' flag carry over to the next time it is shown.
+        Me.DialogResult = DialogResult.OK
         oParent.Activate()
 
     End Sub

@@ -39,8 +39,9 @@ Public Class frmScriptEd2
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        ' Hidden, not closed, so the one instance the main window keeps is shown again.
-        Me.Hide()
+        ' The result ends the dialog without disposing it, so the one instance the main window
+        ' keeps is shown again.
+        Me.DialogResult = DialogResult.OK
         oParent.Activate()
     End Sub
 End Class

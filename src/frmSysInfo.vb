@@ -3,8 +3,8 @@ Public Class frmSysInfo
     Public oParent As Object
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
-        ' Hide keeps the instance reusable; with ControlBox off, this button is the only way out.
-        Me.Hide()
+        ' The result keeps the instance reusable; with ControlBox off, this button is the only way out.
+        Me.DialogResult = DialogResult.OK
         oParent.Activate()
 
     End Sub

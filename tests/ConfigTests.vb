@@ -65,8 +65,10 @@ Public Class ConfigTests
     <Fact>
     Public Sub J11_OutputModeAndSlewRatesAreSent()
         Ui.Run(Sub()
-                   Dim main As MainForm1 = Ui.Connect(setup:={"OUTP:MODE CVHS"})
+                   Dim main As MainForm1 = Ui.Connect(setup:={"OUTP:MODE CVHS", "CURR:SLEW:FALL 12"})
+                   Dim shown As Double
                    Ui.WhenShown(Of frmIVCfg)(Sub(f)
+                                                 shown = f.rangeCurrSlewDown.Value
                                                  f.optCVLS.PerformClick()
                                                  ' Beyond the supply's maximum of 60, so held to it.
                                                  f.rangeVolSlewUp.Text = "100"
@@ -75,6 +77,7 @@ Public Class ConfigTests
                                              End Sub)
                    main.btnIVCfg.PerformClick()
                    Assert.Equal("2", main.oConn.getCmd("OUTP:MODE?"))
+                   Assert.Equal(12.0, shown)
                    Assert.Equal("60", main.oConn.getCmd("VOLT:SLEW:RIS?"))
                End Sub)
     End Sub
@@ -118,6 +121,26 @@ Public Class ConfigTests
                                                 End Sub)
                    main.btnAbout.PerformClick()
                    Assert.Equal("Application Version: 1.3.2.0 Firmware Version: 01.20", text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MainWindowIsUsableAfterEachDialog()
+        Ui.Run(Sub()
+                   Dim main As MainForm1 = Ui.Connect()
+                   Ui.WhenShown(Of frmPowerCfg)(Sub(f) f.btnOk.PerformClick())
+                   main.btnPwrOnCfg.PerformClick()
+                   Ui.WhenShown(Of frmLANCfg)(Sub(f) f.Button1.PerformClick())
+                   main.btnLANCfg.PerformClick()
+                   Ui.WhenShown(Of frmIVCfg)(Sub(f) f.btnOK.PerformClick())
+                   main.btnIVCfg.PerformClick()
+                   Ui.WhenShown(Of frmOutputDelayCfg)(Sub(f) f.btnOK.PerformClick())
+                   main.btnOuputDelayCfg.PerformClick()
+                   Ui.WhenShown(Of frmSysInfo)(Sub(f) f.Button1.PerformClick())
+                   main.btnSysInfo.PerformClick()
+                   ' Each button works only while the main window is enabled again.
+                   Assert.Empty(Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible And f IsNot main))
+                   Assert.True(main.Enabled)
                End Sub)
     End Sub
 End Class

@@ -34,6 +34,7 @@ Friend Module Ui
         Using done As New ManualResetEventSlim()
             work.Add(Sub()
                          MessageAnswer = "Yes"
+                         Global.pswapp.My.MySettings.Default.SeqAcive = False
                          Messages.Clear()
                          pending.Clear()
                          Try

@@ -11,12 +11,13 @@ Namespace WindowsForms
         Inherits TextBox
         Implements ISupportInitialize
         Private numericValue As Double
-        Private valueRange As New Range(Double.MinValue, Double.MaxValue)
         Private mode As NumericFormatMode = NumericFormatMode.CreateSimpleDoubleMode(2)
 
         Public Event BeforeChangeValue(sender As Object, e As BeforeChangeNumericValueEventArgs)
         Public Event AfterChangeValue(sender As Object, e As AfterChangeNumericValueEventArgs)
 
+        ''' <summary>The span a new value is held to; the value already held stays as it is.</summary>
+        Public Property Range As New Range(Double.MinValue, Double.MaxValue)
         Public Property CoercionInterval As Double
         Public Property OutOfRangeMode As NumericOutOfRangeMode
 
@@ -32,23 +33,13 @@ Namespace WindowsForms
                 If CoercionInterval > 0 Then
                     value = Math.Round(Math.Round(value / CoercionInterval) * CoercionInterval, 10)
                 End If
-                value = Math.Max(valueRange.Minimum, Math.Min(valueRange.Maximum, value))
+                value = Math.Max(Range.Minimum, Math.Min(Range.Maximum, value))
                 If value <> numericValue Then
                     RaiseEvent BeforeChangeValue(Me, New BeforeChangeNumericValueEventArgs())
                     numericValue = value
                     ShowValue()
                     RaiseEvent AfterChangeValue(Me, New AfterChangeNumericValueEventArgs())
                 End If
-            End Set
-        End Property
-
-        Public Property Range As Range
-            Get
-                Return valueRange
-            End Get
-            Set(value As Range)
-                valueRange = value
-                Me.Value = numericValue
             End Set
         End Property
 

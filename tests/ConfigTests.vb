@@ -39,16 +39,15 @@ Public Class ConfigTests
     <Fact>
     Public Sub J10_LanConfigShowsTheAddressesAndSendsOnlyValidOnes()
         Ui.Run(Sub()
-                   Dim main As MainForm1 = Ui.Connect(setup:={"SYST:COMM:LAN:DHCP 0", "SYST:COMM:ENAB SOCK,1"})
+                   Dim main As MainForm1 = Ui.Connect(setup:={"SYST:COMM:LAN:DHCP 0", "SYST:COMM:ENAB SOCK,1", "SYST:COMM:LAN:IPAD 127.0.0.1"})
                    Dim shown As String = Nothing
+                   Dim held As New List(Of String)
                    Ui.WhenShown(Of frmLANCfg)(Sub(f)
                                                   shown = f.txtMACAddr.Text & " " & f.txtIPAddr.Text & " " & f.txtGateway.Text
                                                   For Each address As String In {"127.0.0", "127.0.0.300", "127.0.0.2"}
                                                       f.txtIPAddr.Text = address
                                                       Ui.Press(f.txtIPAddr, Keys.Enter)
-                                                      Ui.WaitFor(Function() Ui.Messages.Count >= 1 Or address = "127.0.0.2", "the address check")
-                                                      If address <> "127.0.0.2" Then Assert.Equal("127.0.0.1", main.oConn.getCmd("SYST:COMM:LAN:IPAD?"))
-                                                      Ui.Messages.Clear()
+                                                      held.Add(main.oConn.getCmd("SYST:COMM:LAN:IPAD?"))
                                                   Next
                                                   f.rdoDHCPEnable.PerformClick()
                                                   f.rdoSocketDisable.PerformClick()
@@ -56,7 +55,9 @@ Public Class ConfigTests
                                               End Sub)
                    main.btnLANCfg.PerformClick()
                    Assert.Equal("00-00-00-00-00-01 127.0.0.1 127.0.0.1", shown)
-                   Assert.Equal("127.0.0.2", main.oConn.getCmd("SYST:COMM:LAN:IPAD?"))
+                   ' The first two are refused with a message; the third is sent.
+                   Assert.Equal(2, Ui.Messages.Count)
+                   Assert.Equal({"127.0.0.1", "127.0.0.1", "127.0.0.2"}, held)
                    Assert.Equal("1", main.oConn.getCmd("SYST:COMM:LAN:DHCP?"))
                    Assert.Equal("0", main.oConn.getCmd("SYST:COMM:ENAB? SOCK"))
                End Sub)

@@ -6,11 +6,10 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Friend Module Ui
-    ''' <summary>The button a message box gets clicked on; "OK" where it has no such button.</summary>
-    Friend MessageAnswer As String
-    ''' <summary>The texts of the message boxes answered during the test.</summary>
+    ''' <summary>The texts of the message boxes answered (Yes, or else OK) during the test.</summary>
     Friend ReadOnly Messages As New List(Of String)
     Private ReadOnly pending As New List(Of Tuple(Of Func(Of Form, Boolean), Action(Of Form)))
+    Private handlerFailure As ExceptionDispatchInfo
     Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
     Private ReadOnly uiThread As Thread = StartUiThread()
 
@@ -33,15 +32,16 @@ Friend Module Ui
         Dim failure As ExceptionDispatchInfo = Nothing
         Using done As New ManualResetEventSlim()
             work.Add(Sub()
-                         MessageAnswer = "Yes"
                          Global.pswapp.My.MySettings.Default.SeqAcive = False
                          Messages.Clear()
                          pending.Clear()
+                         handlerFailure = Nothing
                          Try
                              body()
                          Catch ex As Exception
                              failure = ExceptionDispatchInfo.Capture(ex)
                          End Try
+                         failure = If(handlerFailure, failure)
                          For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                              f.Close()
                              f.Dispose()
@@ -135,16 +135,23 @@ Friend Module Ui
             If f.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
                 Dim buttons As List(Of Button) = f.Controls.OfType(Of Button)().ToList()
-                Dim answer As Button = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = MessageAnswer), buttons.First(Function(b) b.Text.Replace("&", "") = "OK"))
+                Dim answer As Button = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes"), buttons.First(Function(b) b.Text.Replace("&", "") = "OK"))
                 answer.PerformClick()
                 Return
             End If
             ' Run from the dialog's own loop, not from this tick, so that the message boxes the action
-            ' opens are answered too.
+            ' opens are answered too. A failing action closes its dialog and fails the test.
             Dim handler As Tuple(Of Func(Of Form, Boolean), Action(Of Form)) = pending.FirstOrDefault(Function(p) p.Item1(f))
             If handler IsNot Nothing Then
                 pending.Remove(handler)
-                f.BeginInvoke(handler.Item2, f)
+                f.BeginInvoke(New MethodInvoker(Sub()
+                                                    Try
+                                                        handler.Item2.Invoke(f)
+                                                    Catch ex As Exception
+                                                        handlerFailure = ExceptionDispatchInfo.Capture(ex)
+                                                        f.Close()
+                                                    End Try
+                                                End Sub))
                 Return
             End If
         Next

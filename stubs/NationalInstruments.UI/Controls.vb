@@ -83,10 +83,21 @@ Namespace WindowsForms
         End Sub
     End Class
 
-    ''' <summary>An on/off switch: a click toggles Value, and every change raises StateChanged.</summary>
-    Public Class Switch
+    ''' <summary>A control that the designers begin and end initializing, which needs nothing of it.</summary>
+    Public MustInherit Class InitializedControl
         Inherits Control
         Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ''' <summary>An on/off switch: a click toggles Value, and every change raises StateChanged.</summary>
+    Public Class Switch
+        Inherits InitializedControl
         Private isOn As Boolean
 
         Public Event StateChanged(sender As Object, e As ActionEventArgs)
@@ -130,18 +141,11 @@ Namespace WindowsForms
             e.Graphics.DrawRectangle(Pens.Black, body)
             TextRenderer.DrawText(e.Graphics, If(isOn, "ON", "OFF"), CaptionFont, body, Color.Black)
         End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     ''' <summary>A lamp painted OnColor or OffColor by Value.</summary>
     Public Class Led
-        Inherits Control
-        Implements ISupportInitialize
+        Inherits InitializedControl
         Private isOn As Boolean
 
         Public Property OnColor As Color = Color.Lime
@@ -165,12 +169,6 @@ Namespace WindowsForms
             End Using
             e.Graphics.DrawRectangle(Pens.Black, 2, 2, Width - 5, Height - 5)
         End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     ''' <summary>
@@ -179,8 +177,7 @@ Namespace WindowsForms
     ''' modes are only kept.
     ''' </summary>
     Public Class WaveformGraph
-        Inherits Control
-        Implements ISupportInitialize
+        Inherits InitializedControl
         Private Const AxisWidth As Integer = 55
 
         Public ReadOnly Property Plots As ElementCollection(Of WaveformPlot)
@@ -317,18 +314,11 @@ Namespace WindowsForms
             Dim nearest As XYCursor = Cursors.Where(Function(c) c.Visible).OrderBy(Function(c) Math.Abs(c.XPosition - x)).FirstOrDefault()
             If nearest IsNot Nothing Then nearest.MoveTo(x)
         End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     ''' <summary>Lists its visible items, each with a line in its plot's color.</summary>
     Public Class Legend
-        Inherits Control
-        Implements ISupportInitialize
+        Inherits InitializedControl
 
         Public ReadOnly Property Items As ElementCollection(Of LegendItem)
         ' Kept only.
@@ -347,12 +337,6 @@ Namespace WindowsForms
                 TextRenderer.DrawText(e.Graphics, item.Text, Font, New Point(28, y), ForeColor)
                 y += Font.Height + 6
             Next
-        End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 End Namespace

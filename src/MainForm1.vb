@@ -414,9 +414,9 @@ Public Class MainForm1
                         ' Call error handling form
                         Dim iVal As Integer = sErrMsg
                         ' Each step takes the low bit, then moves the remaining value down by a
-                        ' division (an integer one where bits are skipped). Every tested bit that is set opens its own modal error dialog
-                        ' with the mode number beside it, so several set bits give several dialogs
-                        ' one after another.
+                        ' division (an integer one where bits are skipped). Every tested bit that is
+                        ' set opens its own modal error dialog with the mode number beside it, so
+                        ' several set bits give several dialogs one after another.
                         Dim iRet As Integer = iVal Mod 2
                         If iRet = 1 Then
                             CallCleanErrForm(1)

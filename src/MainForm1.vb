@@ -161,8 +161,8 @@ Public Class MainForm1
 
     ' connect menu handler
     Public Sub menuConnect()
-        ' Polling stops while the connect window is open. Only Activated restarts it, and only on
-        ' a change to connected.
+        ' Polling stops while the connect window is open. Activated restarts it once the window is
+        ' hidden and the supply is connected.
         TimerQuery.Enabled = False
         oConn.oParent = Me
         oConn.Show()
@@ -174,9 +174,9 @@ Public Class MainForm1
 
     ''' <summary>
     ''' Runs each time the form regains focus, including after the modeless connect window closes.
-    ''' Ranges and state are reloaded and the timer restarted only when the connection flag has
-    ''' changed to connected since the last activation. An unchanged state leaves the timer as it
-    ''' is.
+    ''' Ranges and state are reloaded only when the connection flag has changed to connected since
+    ''' the last activation. The timer runs again whenever the supply is connected and the connect
+    ''' window is hidden.
     ''' </summary>
     Private Sub Main1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Dim bDevIni As Boolean = False
@@ -190,6 +190,7 @@ Public Class MainForm1
             Me.DoQryInit()
             TimerQuery.Enabled = True
         End If
+        If bConnected And Not oConn.Visible Then TimerQuery.Enabled = True
         If Not bConnected Then
             Me.Text = "CYDAREL PSW Application Version:" + ApplicationVer + " Disconnected"
         End If

@@ -58,6 +58,18 @@ Public Class ConnectTests
     End Sub
 
     <Fact>
+    Public Sub J2_ConnectConfigOpenedAgainWhileConnectedResumesPolling()
+        Ui.Run(Sub()
+                   Dim main As MainForm1 = Ui.Connect()
+                   Ui.ConnectConfig(main)
+                   Ui.Click(main.oConn, "btnOK")
+                   Ui.WaitFor(Function() Form.ActiveForm Is main, "the main window to be active")
+                   main.swOutput.Value = True
+                   Ui.WaitFor(Function() main.oConn.getCmd("OUTP?") = "1", "OUTP? to answer 1")
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub J3_TypedQueryShowsTheReply()
         Ui.Run(Sub()
                    Dim main As MainForm1 = Ui.Connect(setup:={"VOLT 2.5"})

@@ -39,6 +39,10 @@ Friend Class PswSupply
         Return Double.Parse(values(header), CultureInfo.InvariantCulture)
     End Function
 
+    Private Shared Function IsNumber(text As String) As Boolean
+        Return Double.TryParse(text, NumberStyles.Float, CultureInfo.InvariantCulture, Nothing)
+    End Function
+
     Private ReadOnly Property OutputOn As Boolean
         Get
             Return values("OUTP") = "1" OrElse values("OUTP").ToUpperInvariant() = "ON"
@@ -84,7 +88,14 @@ Friend Class PswSupply
                 Dim state As String = parameters.First(Function(p) IsNumeric(p))
                 values(Key(header, parameters.Where(Function(p) Not IsNumeric(p)).ToArray())) = state
             Case Else
-                values(header) = String.Join(",", parameters)
+                Dim value As String = String.Join(",", parameters)
+                Dim stored As String = Nothing
+                ' A numeric setting takes ON and OFF as 1 and 0, and refuses any other non-number.
+                If values.TryGetValue(header, stored) AndAlso IsNumber(stored) Then
+                    value = If(value.ToUpperInvariant() = "ON", "1", If(value.ToUpperInvariant() = "OFF", "0", value))
+                    If Not IsNumber(value) Then Return
+                End If
+                values(header) = value
         End Select
         ' Over-voltage protection: the output may not stay on above the protection level; the trip
         ' sets bit 0 of the questionable condition until OUTP:PROT:CLE.

@@ -31,9 +31,12 @@ Public Class Session
     Public Property TerminationCharacter As Integer = 10
     Public Property TerminationCharacterEnabled As Boolean
 
+    ''' <summary>A line feed ends a message: each line of a write is run in turn.</summary>
     Friend Sub Write(command As String)
-        Dim reply As String = PswSupply.Instance.Execute(command)
-        If reply IsNot Nothing Then replies.Enqueue(reply & vbLf)
+        For Each message As String In command.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            Dim reply As String = PswSupply.Instance.Execute(message)
+            If reply IsNot Nothing Then replies.Enqueue(reply & vbLf)
+        Next
     End Sub
 
     Friend Function Read() As String

@@ -45,7 +45,7 @@ Friend Class PswSupply
 
     Private ReadOnly Property OutputOn As Boolean
         Get
-            Return values("OUTP") = "1" OrElse values("OUTP").ToUpperInvariant() = "ON"
+            Return values("OUTP") = "1"
         End Get
     End Property
 
@@ -85,8 +85,8 @@ Friend Class PswSupply
                 values(header) = If(mode < 0, parameters(0), mode.ToString())
             Case "SYST:COMM:ENAB"
                 ' The state and the interface may come in either order.
-                Dim state As String = parameters.First(Function(p) IsNumeric(p))
-                values(Key(header, parameters.Where(Function(p) Not IsNumeric(p)).ToArray())) = state
+                Dim state As String = parameters.First(Function(p) IsNumber(p))
+                values(Key(header, parameters.Where(Function(p) Not IsNumber(p)).ToArray())) = state
             Case Else
                 Dim value As String = String.Join(",", parameters)
                 Dim stored As String = Nothing

@@ -565,10 +565,11 @@ Public Class MainForm1
             oPwrConfig = New frmPowerCfg(Me, oConn)
         End If
         ' Declining leaves the dialog unopened. Setting the switch only fills the send buffer, so
-        ' with the timer paused the off command goes out when polling resumes.
+        ' with the timer paused the off command is sent here, before the dialog opens.
         If bOutputMode Then
             If MsgBoxResult.Yes = MsgBox("PSW Output mode will Turn OFF!", MsgBoxStyle.YesNo) Then
                 Me.swOutput.Value = 0
+                DoQryTimer()
                 oPwrConfig.ShowDialog()
             End If
         Else
@@ -649,14 +650,14 @@ Public Class MainForm1
 
     Private Sub swBleeder_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles swBleeder.StateChanged
         If txtSendBuffer.Text <> String.Empty Then
-            Thread.Sleep(100)
+            If Not txtSendBuffer.Text.StartsWith(cmdSetConfBleederStat) Then DoQryTimer()
         End If
         txtSendBuffer.Text = cmdSetConfBleederStat + IIf(swBleeder.Value, "1", "0")
     End Sub
 
     Private Sub swBuzzer_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles swBuzzer.StateChanged
         If txtSendBuffer.Text <> String.Empty Then
-            Thread.Sleep(100)
+            If Not txtSendBuffer.Text.StartsWith(cmdSetConfBeepStat) Then DoQryTimer()
         End If
         txtSendBuffer.Text = cmdSetConfBeepStat + IIf(swBuzzer.Value, "1", "0")
     End Sub
@@ -664,7 +665,7 @@ Public Class MainForm1
     ' set output state
     Private Sub swOutput_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles swOutput.StateChanged
         If txtSendBuffer.Text <> String.Empty Then
-            Thread.Sleep(100)
+            If Not txtSendBuffer.Text.StartsWith(cmdSetOutp) Then DoQryTimer()
         End If
         txtSendBuffer.Text = cmdSetOutp + IIf(swOutput.Value, "1", "0")
         bOutputMode = swOutput.Value
@@ -673,10 +674,10 @@ Public Class MainForm1
 
     '   set voltage range
     Private Sub rangeVoltage_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeVoltage.AfterChangeValue
-        ' The buffer holds one command for the next tick, and a newer value replaces one not yet
-        ' sent.
+        ' The buffer holds one command for the next tick. A newer value of the same setting
+        ' replaces one not yet sent; a command for another setting is sent first.
         If txtSendBuffer.Text <> String.Empty Then
-            Thread.Sleep(100)
+            If Not txtSendBuffer.Text.StartsWith(cmdSetVolt) Then DoQryTimer()
         End If
         ' The invariant culture writes "." as the decimal separator whatever the PC locale.
         txtSendBuffer.Text = cmdSetVolt + rangeVoltage.Value.ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -686,7 +687,7 @@ Public Class MainForm1
 
     Private Sub rangeCurrent_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeCurrent.AfterChangeValue
         If txtSendBuffer.Text <> String.Empty Then
-            Thread.Sleep(100)
+            If Not txtSendBuffer.Text.StartsWith(cmdSetCurr) Then DoQryTimer()
         End If
 
         txtSendBuffer.Text = cmdSetCurr + rangeCurrent.Value.ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -694,7 +695,7 @@ Public Class MainForm1
 
     Private Sub rangeOVP_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeOVP.AfterChangeValue
         If txtSendBuffer.Text <> String.Empty Then
-            Thread.Sleep(100)
+            If Not txtSendBuffer.Text.StartsWith(cmdSetVoltProt) Then DoQryTimer()
         End If
         txtSendBuffer.Text = cmdSetVoltProt + rangeOVP.Value.ToString(System.Globalization.CultureInfo.InvariantCulture)
 
@@ -702,14 +703,14 @@ Public Class MainForm1
 
     Private Sub rangeOCP_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeOCP.AfterChangeValue
         If txtSendBuffer.Text <> String.Empty Then
-            Thread.Sleep(100)
+            If Not txtSendBuffer.Text.StartsWith(cmdSetCurrProt) Then DoQryTimer()
         End If
         txtSendBuffer.Text = cmdSetCurrProt + rangeOCP.Value.ToString(System.Globalization.CultureInfo.InvariantCulture)
     End Sub
 
     Private Sub rangeResister_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeResister.AfterChangeValue
         If txtSendBuffer.Text <> String.Empty Then
-            Thread.Sleep(100)
+            If Not txtSendBuffer.Text.StartsWith(cmdSetRes) Then DoQryTimer()
         End If
         txtSendBuffer.Text = cmdSetRes + rangeResister.Value.ToString(System.Globalization.CultureInfo.InvariantCulture)
     End Sub

@@ -11,6 +11,8 @@ Public Class frmIVCfg
     Private sVolSlewDown As String
     Private sCurrSlewUp As String
     Private sCurrSlewDown As String
+    ''' <summary>True while DoQryInit sets the controls from the device, so nothing is sent back.</summary>
+    Private bRefreshMode As Boolean = False
     Private Sub frmIVCfg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         btnRefresh.Enabled = False
         ' oParent must be set; the parameterless constructor leaves it Nothing, and Load would
@@ -27,6 +29,7 @@ Public Class frmIVCfg
     Private Sub DoQryInit()
         ' load and initialize config from power supply
         If oParent.bConnected Then
+            bRefreshMode = True
             ' Query output mode
             sOutpMode = oConn.getCmd(cmdQryOutpMode)
             ' The reply may be a code "0" to "3" or the mode name; any other reply leaves the
@@ -47,26 +50,26 @@ Public Class frmIVCfg
             ' reply of 2 with limits 0.1 to 1 shows 1. Val gives 0 for a non-numeric limit reply.
             rangeVolSlewUp.Range = r
             sVolSlewUp = oConn.getCmd(cmdQryVoltSlewRis)
-            ' The reply string is converted implicitly to Double, so a non-numeric reply throws
-            ' InvalidCastException.
-            rangeVolSlewUp.Value = sVolSlewUp
+            ' The reply is read with "." as the decimal point whatever the PC locale, so a
+            ' non-numeric reply throws FormatException.
+            rangeVolSlewUp.Value = Double.Parse(sVolSlewUp, System.Globalization.CultureInfo.InvariantCulture)
 
             r = New NationalInstruments.UI.Range(Val(oConn.getCmd(cmdQryVoltSlewFallMin)), Val(oConn.getCmd(cmdQryVoltSlewFallMax)))
             rangeVolSlewDown.Range = r
             sVolSlewDown = oConn.getCmd(cmdQryVoltSlewFall)
-            rangeVolSlewDown.Value = sVolSlewDown
+            rangeVolSlewDown.Value = Double.Parse(sVolSlewDown, System.Globalization.CultureInfo.InvariantCulture)
 
             ' Query Current Slew Rate
             r = New NationalInstruments.UI.Range(Val(oConn.getCmd(cmdQryCurrSlewRisMin)), Val(oConn.getCmd(cmdQryCurrSlewRisMax)))
             rangeCurrSlewUp.Range = r
             sCurrSlewUp = oConn.getCmd(cmdQryCurrSlewRis)
-            rangeCurrSlewUp.Value = sCurrSlewUp
+            rangeCurrSlewUp.Value = Double.Parse(sCurrSlewUp, System.Globalization.CultureInfo.InvariantCulture)
 
             r = New NationalInstruments.UI.Range(Val(oConn.getCmd(cmdQryCurrSlewFallMin)), Val(oConn.getCmd(cmdQryCurrSlewFallMax)))
             rangeCurrSlewDown.Range = r
             sCurrSlewDown = oConn.getCmd(cmdQryCurrSlewFall)
-            rangeCurrSlewDown.Value = sCurrSlewDown
-
+            rangeCurrSlewDown.Value = Double.Parse(sCurrSlewDown, System.Globalization.CultureInfo.InvariantCulture)
+            bRefreshMode = False
         End If
     End Sub
 
@@ -91,9 +94,9 @@ Public Class frmIVCfg
                 ByVal sender As System.Object, _
                 ByVal e As System.EventArgs) _
                 Handles optCVHS.CheckedChanged
-        ' The mode is sent only while the form is visible, so Checked set from code on a hidden
-        ' form is not written back.
-        If Me.Visible Then
+        ' The mode is sent only while the form is visible and not being read from the device, so
+        ' Checked set from code is not written back.
+        If Me.Visible And Not bRefreshMode Then
             oConn.sendCmd(cmdSetOutpMode & " " & "CVHS")
             sOutpMode = "0"
         End If
@@ -103,7 +106,7 @@ Public Class frmIVCfg
                     ByVal sender As System.Object, _
                     ByVal e As System.EventArgs) _
                     Handles optCCHS.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And Not bRefreshMode Then
             oConn.sendCmd(cmdSetOutpMode & " " & "CCHS")
             sOutpMode = "1"
         End If
@@ -113,7 +116,7 @@ Public Class frmIVCfg
                     ByVal sender As System.Object, _
                     ByVal e As System.EventArgs) _
                     Handles optCVLS.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And Not bRefreshMode Then
             oConn.sendCmd(cmdSetOutpMode & " " & "CVLS")
             sOutpMode = "2"
         End If
@@ -123,7 +126,7 @@ Public Class frmIVCfg
                     ByVal sender As System.Object, _
                     ByVal e As System.EventArgs) _
                     Handles optCCLS.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And Not bRefreshMode Then
             oConn.sendCmd(cmdSetOutpMode & " " & "CCLS")
             sOutpMode = "3"
         End If
@@ -134,23 +137,28 @@ Public Class frmIVCfg
                     ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) _
                     Handles rangeVolSlewUp.AfterChangeValue
         ' No separator is added here, unlike the mode commands, so the command constant must carry
-        ' its own. There is no Visible check, so any change that raises this event is sent.
-        oConn.sendCmd(cmdSetVoltSlewRis & rangeVolSlewUp.Value.ToString)
+        ' its own. Any change but one made while reading the device is sent, with "." as the
+        ' decimal point whatever the PC locale.
+        If bRefreshMode Then Exit Sub
+        oConn.sendCmd(cmdSetVoltSlewRis & rangeVolSlewUp.Value.ToString(System.Globalization.CultureInfo.InvariantCulture))
         sVolSlewUp = rangeVolSlewUp.Value.ToString
     End Sub
 
     Private Sub rangeVolSlewDown_AfterChangeValue(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeVolSlewDown.AfterChangeValue
-        oConn.sendCmd(cmdSetVoltSlewFall & rangeVolSlewDown.Value.ToString)
+        If bRefreshMode Then Exit Sub
+        oConn.sendCmd(cmdSetVoltSlewFall & rangeVolSlewDown.Value.ToString(System.Globalization.CultureInfo.InvariantCulture))
         sVolSlewDown = rangeVolSlewDown.Value.ToString
     End Sub
 
     Private Sub rangeCurrSlewUp_AfterChangeValue(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeCurrSlewUp.AfterChangeValue
-        oConn.sendCmd(cmdSetCurrSlewRis & rangeCurrSlewUp.Value.ToString)
+        If bRefreshMode Then Exit Sub
+        oConn.sendCmd(cmdSetCurrSlewRis & rangeCurrSlewUp.Value.ToString(System.Globalization.CultureInfo.InvariantCulture))
         sCurrSlewUp = rangeCurrSlewUp.Value.ToString
     End Sub
 
     Private Sub rangeCurrSlewDown_AfterChangeValue(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeCurrSlewDown.AfterChangeValue
-        oConn.sendCmd(cmdSetCurrSlewFall & rangeCurrSlewDown.Value.ToString)
+        If bRefreshMode Then Exit Sub
+        oConn.sendCmd(cmdSetCurrSlewFall & rangeCurrSlewDown.Value.ToString(System.Globalization.CultureInfo.InvariantCulture))
         sCurrSlewDown = rangeCurrSlewDown.Value.ToString
     End Sub
 

@@ -14,6 +14,8 @@ Public Class frmLANCfg
     Dim iWeb As Integer
     Dim iPassword As Integer
     Dim sPassword As String = ""
+    ''' <summary>True while DoQryInit sets the radio buttons from the device, so nothing is sent back.</summary>
+    Dim bRefreshMode As Boolean = False
 
     
 
@@ -35,6 +37,7 @@ Public Class frmLANCfg
     Private Sub DoQryInit()
         ' Checked again because Refresh can be clicked after the connection state has changed.
         If oParent.bConnected Then
+            bRefreshMode = True
             Me.txtMACAddr.Text = oConn.getCmd(modCommand.cmdQryCommLanMac)
             Me.txtHostName.Text = oConn.getCmd(modCommand.cmdQryCommLanHost)
             ' The reply is converted to Integer. Any value other than 0 or 1 leaves the radio
@@ -78,6 +81,7 @@ Public Class frmLANCfg
                 Case 0
                     Me.rdoPasswordDisable.Checked = True
             End Select
+            bRefreshMode = False
         End If
     End Sub
 
@@ -99,9 +103,9 @@ Public Class frmLANCfg
     End Sub
 
     Private Sub rdoLanEnable_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoLanEnable.CheckedChanged
-        ' The Visible check keeps the Checked changes made by DoQryInit during Load from being
+        ' bRefreshMode keeps the Checked changes made by DoQryInit, on Load or Refresh, from being
         ' sent back to the instrument.
-        If Me.Visible Then
+        If Me.Visible And Not bRefreshMode Then
             If Not oParent.bOutputMode Then
                 oConn.sendCmd(cmdSetCommEnableLan & " 1" & ",LAN")
                 Me.iLanEnable = 1
@@ -116,7 +120,7 @@ Public Class frmLANCfg
 
 
     Private Sub rdoLanDisable_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoLanDisable.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And Not bRefreshMode Then
             If Not oParent.bOutputMode Then
                 oConn.sendCmd(cmdSetCommEnableLan & " 0" & ",LAN")
                 Me.iLanEnable = 0
@@ -127,7 +131,7 @@ Public Class frmLANCfg
     End Sub
 
     Private Sub rdoDHCPEnable_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoDHCPEnable.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And Not bRefreshMode Then
             If Not oParent.bOutputMode Then
                 Me.oConn.sendCmd(cmdSetCommLanDhcp & " 1")
                 Me.iLanDHCP = 1
@@ -138,7 +142,7 @@ Public Class frmLANCfg
     End Sub
 
     Private Sub rdoDHCPDisable_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoDHCPDisable.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And Not bRefreshMode Then
             If Not oParent.bOutputMode Then
                 Me.oConn.sendCmd(cmdSetCommLanDhcp & " 0")
                 Me.iLanDHCP = 0
@@ -169,7 +173,7 @@ Public Class frmLANCfg
     End Sub
 
     Private Sub rdoSocketEnable_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoSocketEnable.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And Not bRefreshMode Then
             If Not oParent.bOutputMode Then
                 Me.oConn.sendCmd(cmdSetCommEnableSock & " 1")
                 Me.iSocket = 1
@@ -180,7 +184,7 @@ Public Class frmLANCfg
     End Sub
 
     Private Sub rdoSocketDisable_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoSocketDisable.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And Not bRefreshMode Then
             If Not oParent.bOutputMode Then
                 Me.oConn.sendCmd(cmdSetCommEnableSock & " 0")
                 Me.iSocket = 0
@@ -191,7 +195,7 @@ Public Class frmLANCfg
     End Sub
 
     Private Sub rdoWebEnable_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoWebEnable.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And Not bRefreshMode Then
             If Not oParent.bOutputMode Then
                 Me.oConn.sendCmd(cmdSetCommEnableWeb & " 1")
                 Me.iWeb = 1
@@ -202,7 +206,7 @@ Public Class frmLANCfg
     End Sub
 
     Private Sub rdoWebDisable_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoWebDisable.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And Not bRefreshMode Then
             If Not oParent.bOutputMode Then
                 Me.oConn.sendCmd(cmdSetCommEnableWeb & " 0")
                 Me.iWeb = 0
@@ -213,7 +217,7 @@ Public Class frmLANCfg
     End Sub
 
     Private Sub rdoPasswordEnable_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoPasswordEnable.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And Not bRefreshMode Then
             If Not oParent.bOutputMode Then
                 Me.oConn.sendCmd(cmdSetCommLanWebPact & " 1")
                 Me.iPassword = 1
@@ -224,7 +228,7 @@ Public Class frmLANCfg
     End Sub
 
     Private Sub rdoPasswordDisable_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoPasswordDisable.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And Not bRefreshMode Then
             If Not oParent.bOutputMode Then
                 Me.oConn.sendCmd(cmdSetCommLanWebPact & " 0")
                 Me.iPassword = 0
@@ -283,20 +287,21 @@ Public Class frmLANCfg
     ''' Runs on every key in the address, host and password boxes. Any key but Enter or Escape turns
     ''' the box yellow to mark an unsent edit, and both Enter and Escape turn it white again. txtBox
     ''' is Object, so TextBox and MaskedTextBox share this path through late binding. Unlike the
-    ''' radio handlers, no space is put between sCmd and the value.
+    ''' radio handlers, no space is put between sCmd and the value. The IP, mask, gateway and DNS
+    ''' boxes are checked as addresses; a value sent becomes the box's saved value, sOld.
     ''' </summary>
-    Private Sub doSetting(ByVal sCmd As String, ByRef txtBox As Object, ByVal sOld As String, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub doSetting(ByVal sCmd As String, ByRef txtBox As Object, ByRef sOld As String, ByVal e As System.Windows.Forms.KeyEventArgs)
         Select Case e.KeyCode
             Case Keys.Enter
                 If Not oParent.bOutputMode Then
-                    If InStr(txtBox.Text, ".") > 0 Then
+                    If txtBox Is txtIPAddr Or txtBox Is txtSubnetMask Or txtBox Is txtGateway Or txtBox Is txtDNS Then
                         If chkIPFmt(txtBox.Text) Then
                             Me.oConn.sendCmd(sCmd & """" + txtBox.Text.trim + """")
-                            sHostName = txtBox.Text
+                            sOld = txtBox.Text
                         End If
                     Else
                         Me.oConn.sendCmd(sCmd + txtBox.Text)
-                        sHostName = txtBox.Text
+                        sOld = txtBox.Text
                     End If
                 Else
                     ' While the output is on, Enter puts back the value saved by DoKeepSetting
@@ -317,7 +322,7 @@ Public Class frmLANCfg
         Dim bIsOK As Boolean = True
 
         Dim aIPAddr() As String = Split(sAddr, ".")
-        Dim iParam As Integer
+        Dim iParam As Double
         If aIPAddr.Count = 4 Then
             For i As Integer = 0 To 3
                 If IsNumeric(aIPAddr(i)) Then

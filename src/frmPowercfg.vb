@@ -146,7 +146,7 @@ Public Class frmPowerCfg
 
     End Sub
 
-    Private Sub rdoCCExtV_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoCCExtV.CheckedChanged
+    Private Sub rdoCCExtV_Click(sender As Object, e As System.EventArgs) Handles rdoCCExtV.Click
         ' Reacts only to user changes: the form must be shown and no device query may be in
         ' progress.
         If Me.Visible And Not bRefreshMode Then

@@ -22,15 +22,16 @@ Public Class frmSysInfo
         If oParent.bConnected Then
             sResp = oConn.getCmd(cmdQryInf)
             If sResp <> "" Then
-                ' Indices 0 to 7 are read unchecked, so the reply needs at least eight
-                ' comma-separated fields.
+                ' Indices 0 to 7 are read; a reply with fewer comma-separated fields leaves the
+                ' missing ones empty.
                 sData = sResp.Split(",")
+                ReDim Preserve sData(7)
                 txtModule.Text = sData(0)
                 If txtModule.Text <> "" Then
                     ' InStr is 1-based; Mid keeps text from "CYDAREL" on, so "xxCYDAREL PSW"
-                    ' becomes "CYDAREL PSW".
+                    ' becomes "CYDAREL PSW". A name without it stays as it is.
                     iPos = InStr(txtModule.Text, "CYDAREL")
-                    txtModule.Text = Mid(txtModule.Text, iPos)
+                    If iPos > 0 Then txtModule.Text = Mid(txtModule.Text, iPos)
                 End If
                 txtSerial.Text = sData(1)
                 txtFirmwareVer.Text = sData(2)

@@ -18,7 +18,10 @@ Public Class MainWindowTests
                    Dim main As MainForm1 = Ui.Connect()
                    main.rangeVoltage.Text = "3.3"
                    Ui.Press(main.rangeVoltage, Keys.Enter)
+                   ' A second setting changed before the next tick does not replace the first.
+                   main.rangeCurrent.Value = 1.5
                    Ui.WaitFor(Function() main.oConn.getCmd("VOLT?") = "3.3", "VOLT? to answer 3.3")
+                   Ui.WaitFor(Function() main.oConn.getCmd("CURR?") = "1.5", "CURR? to answer 1.5")
                End Sub)
     End Sub
 

@@ -8,6 +8,8 @@ Imports System.Threading
 Friend Module Ui
     ''' <summary>The texts of the message boxes answered (Yes, or else OK) during the test.</summary>
     Friend ReadOnly Messages As New List(Of String)
+    ''' <summary>The button that answers a Yes/No message box: Yes unless a test says No.</summary>
+    Friend YesNoAnswer As String
     Private ReadOnly pending As New List(Of Tuple(Of Func(Of Form, Boolean), Action(Of Form)))
     Private handlerFailure As ExceptionDispatchInfo
     Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
@@ -34,6 +36,8 @@ Friend Module Ui
             work.Add(Sub()
                          Global.pswapp.My.MySettings.Default.SeqAcive = False
                          Messages.Clear()
+                         YesNoAnswer = "Yes"
+                         Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
                          pending.Clear()
                          handlerFailure = Nothing
                          Try
@@ -135,7 +139,7 @@ Friend Module Ui
             If f.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
                 Dim buttons As List(Of Button) = f.Controls.OfType(Of Button)().ToList()
-                Dim answer As Button = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes"), buttons.First(Function(b) b.Text.Replace("&", "") = "OK"))
+                Dim answer As Button = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = YesNoAnswer), buttons.First(Function(b) b.Text.Replace("&", "") = "OK"))
                 answer.PerformClick()
                 Return
             End If

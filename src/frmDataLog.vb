@@ -262,10 +262,10 @@ Public Class frmDataLog
             End If
         Else
             If btnDataLogRun.Enabled Or btnDataLogStop.Enabled Then
+                ' A recording in progress ends as Stop ends it, so that it can be saved.
+                If btnDataLogStop.Enabled Then DataLogStop()
                 btnDataLogRun.Enabled = False
                 btnDataLogStop.Enabled = False
-                ' Only the sampling timer is stopped here, not DataLogStop. Save and the cursor
-                ' controls keep their recording-time state.
                 Timer1.Enabled = False
             End If
         End If
@@ -466,7 +466,7 @@ Public Class frmDataLog
             Try
 
                 ' iStep marks progress. The Catch flushes and closes the writer only once it has
-                ' been opened (step 2 or later). Failures show no message.
+                ' been opened (step 2 or later), and shows why the file was not saved.
                 iStep = 1
                 sw = New StreamWriter(strFN, False)
                 iStep = 2
@@ -475,8 +475,9 @@ Public Class frmDataLog
                 sw.WriteLine("Rec. Length:," & iTotIdx.ToString & ",")
                 For i = 0 To iTotIdx - 1
                     ' Seq and loop columns are written only while DisplaySequnce is True, which
-                    ' decides how LoadLogData reads the row back.
-                    strResult = i.ToString & "," & dVol(i).ToString & "," & dCurr(i).ToString + IIf(DisplaySequnce, "," & dSeq(i).ToString + "," + dLoop(i).ToString, "")
+                    ' decides how LoadLogData reads the row back. Values keep "." as the decimal
+                    ' point whatever the PC locale, as Val reads them back.
+                    strResult = i.ToString & "," & dVol(i).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & dCurr(i).ToString(System.Globalization.CultureInfo.InvariantCulture) + IIf(DisplaySequnce, "," & dSeq(i).ToString(System.Globalization.CultureInfo.InvariantCulture) + "," + dLoop(i).ToString(System.Globalization.CultureInfo.InvariantCulture), "")
                     sw.WriteLine(strResult)
                 Next
                 iStep = 3
@@ -490,6 +491,7 @@ Public Class frmDataLog
                     sw.Close()
                     sw = Nothing
                 End If
+                MsgBox("Data Log File is not saved into " & strFN & ": " & ex.Message)
             End Try
         End If
     End Sub
@@ -657,7 +659,7 @@ Public Class frmDataLog
 
     Private Sub btnProgStopSeq_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProgStopSeq.Click
         FpTestState.Visible = False
-        oParent.oScriptEd.btnProgPaused_Click(sender, e)
+        oParent.oScriptEd.btnProgStopSeq_Click(sender, e)
     End Sub
     Public Sub SetSeqButtonState()
 
@@ -668,8 +670,8 @@ Public Class frmDataLog
             NumProg.Enabled = True
             btnProgLoad.Enabled = True
             If Not oParent.oScriptEd Is Nothing Then
-                btnProgStop.Enabled = oParent.oScriptEd.btnProgStopSeq.Enabled
-                btnProgStopSeq.Enabled = oParent.oScriptEd.btnProgStop.Enabled
+                btnProgStop.Enabled = oParent.oScriptEd.btnProgStop.Enabled
+                btnProgStopSeq.Enabled = oParent.oScriptEd.btnProgStopSeq.Enabled
                 btnProgRun.Enabled = oParent.oScriptEd.btnProgRun.Enabled
                 btnProgPaused.Enabled = oParent.oScriptEd.btnProgPaused.Enabled
             End If

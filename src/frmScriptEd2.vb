@@ -33,9 +33,12 @@ Public Class frmScriptEd2
         SetProgState("STOP", False)
     End Sub
 
-    ''' <summary>StopSeq takes this handler too, as it does on the data log.</summary>
-    Public Sub btnProgPaused_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProgPaused.Click, btnProgStopSeq.Click
+    Public Sub btnProgPaused_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProgPaused.Click
         SetProgState("PAUSE", False)
+    End Sub
+
+    Public Sub btnProgStopSeq_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProgStopSeq.Click
+        SetProgState("STOP", False)
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click

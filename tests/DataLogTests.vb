@@ -21,11 +21,15 @@ Public Class DataLogTests
                    Global.pswapp.My.MySettings.Default.LogDir = folder
                    Dim log As frmDataLog = OpenLog("VOLT 5", "OUTP 1")
                    Assert.False(log.oParent.rangeVoltage.Enabled)
+                   ' A locale that writes a comma as the decimal point, and a voltage that needs one.
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                   log.oConn.sendCmd("VOLT 5.5")
+                   Ui.WaitFor(Function() log.oParent.txtDispVolt.Text = "5,500", "the measured voltage")
                    log.btnDataLogRun.PerformClick()
                    Ui.WaitFor(Function() log.LabelIdx.Text = "3", "three samples")
                    log.btnDataLogStop.PerformClick()
                    Dim recorded As Double() = Voltages(log)
-                   Assert.Equal({5.0, 5.0, 5.0}, recorded.Take(3))
+                   Assert.Equal({5.5, 5.5, 5.5}, recorded.Take(3))
 
                    Ui.WhenShown("Browse For Folder", Sub(f) f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick())
                    log.btnSaveDataLog.PerformClick()
@@ -52,6 +56,7 @@ Public Class DataLogTests
                    log.oParent.swOutput.Value = False
                    Ui.WaitFor(Function() Not log.btnDataLogRun.Enabled And Not log.btnDataLogStop.Enabled, "Run and Stop to be disabled")
                    Assert.False(log.Timer1.Enabled)
+                   Assert.True(log.btnSaveDataLog.Enabled)
                End Sub)
     End Sub
 

@@ -23,6 +23,8 @@ Public Class SequenceTests
                    Ui.WaitFor(Function() log.btnProgPaused.Enabled, "the data log to take the editor's button states")
                    log.btnProgPaused.PerformClick()
                    Assert.Equal("PAUSE,""1""", main.oConn.getCmd(":PROG:STAT?"))
+                   log.btnProgStopSeq.PerformClick()
+                   Assert.Equal("STOP,""1""", main.oConn.getCmd(":PROG:STAT?"))
 
                    main.FpNumProg.Text = ""
                    log.NumProg.Value = 1

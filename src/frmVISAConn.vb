@@ -77,7 +77,11 @@ Public Class frmVISAConn
     End Sub
 
     Public Sub DevClose()
-        ' The connection flag and firmware version are reset, but dev488 is left as it is.
+        ' The session is closed, and the connection flag and firmware version are reset.
+        If Not dev488 Is Nothing Then
+            CObj(dev488).Close()
+            dev488 = Nothing
+        End If
         oParent.FirmwareVer = ""
         availableResourcesListBox.Items.Clear()
         visaResourceNameTextBox.Text = ""
@@ -103,7 +107,7 @@ Public Class frmVISAConn
 
             ' Termination is turned on once per session, after the first write and before the
             ' read. ReadString then stops at a line feed (&HA). DoCheckConnection clears
-            ' bTermChar so each new session gets this again.
+            ' bTermChar so each new session gets this again, but a TCP one, which keeps it off.
             If Me.bTermChar = False Then
                 dev488.IO.TerminationCharacterEnabled = True
                 dev488.IO.TerminationCharacter = &HA
@@ -260,8 +264,9 @@ Public Class frmVISAConn
         ' This forces doQuery to set up termination again on the new session.
         bTermChar = False
 
-        If bDevConnected Then
+        If Not dev488 Is Nothing Then
             CObj(dev488).Close()
+            bDevConnected = False
         End If
 
         If sConnStr <> String.Empty Then
@@ -280,6 +285,7 @@ Public Class frmVISAConn
                 ' GPIB device.
                 If InStr(visaResourceNameTextBox.Text, "TCP") > 0 Then
                     dev488.IO.TerminationCharacterEnabled = False
+                    Me.bTermChar = True
                 End If
                 ' The probe sends whatever writeTextBox holds. Identification relies on it
                 ' still being "*IDN?\n".

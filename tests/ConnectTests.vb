@@ -37,6 +37,7 @@ Public Class ConnectTests
         Ui.Run(Sub()
                    Dim main As MainForm1 = Ui.Connect("TCPIP0::localhost::2268::SOCKET")
                    Assert.Equal(2, main.oConn.iConnedMode)
+                   Assert.False(main.oConn.dev488.IO.TerminationCharacterEnabled)
                    Assert.False(main.btnLANCfg.Enabled)
                    Assert.True(main.btnIVCfg.Enabled)
                End Sub)

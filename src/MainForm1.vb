@@ -104,7 +104,7 @@ Public Class MainForm1
         'set range index
         Dim riVolt As NationalInstruments.UI.Range = New NationalInstruments.UI.Range(dVMin, dVMax)
         Me.rangeVoltage.Range = riVolt
-        iVolDigi = CInt(GetPrecision(sV))
+        iVolDigi = GetPrecision(sV)
         ' Voltage shows one decimal more than GetPrecision gives, and the coercion step matches
         ' it. For example, iVolDigi 2 gives 3 decimals and a step of 0.001.
         Me.rangeVoltage.FormatMode = NumericFormatMode.CreateSimpleDoubleMode(iVolDigi + 1)
@@ -115,7 +115,7 @@ Public Class MainForm1
         dVMax = Double.Parse(sV, System.Globalization.CultureInfo.InvariantCulture)
         dVMin = Double.Parse(oConn.getCmd("CURR? MIN"), System.Globalization.CultureInfo.InvariantCulture)
         Dim riCurr As NationalInstruments.UI.Range = New NationalInstruments.UI.Range(dVMin, dVMax)
-        iCurrDigi = CInt(GetPrecision(sV, 2))
+        iCurrDigi = GetPrecision(sV, 2)
         Me.rangeCurrent.Range = riCurr
         ' Current and OCP use iCurrDigi as it is, so 2 gives 0.01 steps.
         Me.rangeCurrent.FormatMode = NumericFormatMode.CreateSimpleDoubleMode(iCurrDigi)
@@ -147,7 +147,7 @@ Public Class MainForm1
         dVMax = Double.Parse(sV, System.Globalization.CultureInfo.InvariantCulture)
         dVMin = Double.Parse(oConn.getCmd("RES? MIN"), System.Globalization.CultureInfo.InvariantCulture)
         Dim riRes As NationalInstruments.UI.Range = New NationalInstruments.UI.Range(dVMin, dVMax)
-        iResDigi = CInt(GetPrecision(sV, 2))
+        iResDigi = GetPrecision(sV, 2)
         Me.rangeResister.Range = riRes
         Me.rangeResister.FormatMode = NumericFormatMode.CreateSimpleDoubleMode(iResDigi + 1)
         rangeResister.CoercionInterval = 1 / Math.Pow(10, iResDigi + 1)
@@ -168,7 +168,7 @@ Public Class MainForm1
         oConn.Show()
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnCfg.Click
+    Private Sub btnConnCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnCfg.Click
         menuConnect()
     End Sub
 
@@ -282,7 +282,7 @@ Public Class MainForm1
                     FpNumProg.Text = sProgNum
 
                 Else
-                    FpNumProg.Text = CStr(1)
+                    FpNumProg.Text = "1"
                 End If
             End If
         End If
@@ -295,7 +295,7 @@ Public Class MainForm1
         'set range index
         riVolt = New NationalInstruments.UI.Range(dVMin, dVMax)
         Me.rangeVoltage.Range = riVolt
-        iVolDigi = CInt(GetPrecision(sV))
+        iVolDigi = GetPrecision(sV)
         Me.rangeVoltage.FormatMode = NumericFormatMode.CreateSimpleDoubleMode(iVolDigi + 1)
         rangeVoltage.CoercionInterval = 1 / Math.Pow(10, iVolDigi + 1)
 
@@ -304,7 +304,7 @@ Public Class MainForm1
         dVMax = Double.Parse(sV, System.Globalization.CultureInfo.InvariantCulture)
         dVMin = Double.Parse(oConn.getCmd("CURR? MIN"), System.Globalization.CultureInfo.InvariantCulture)
         riVolt = New NationalInstruments.UI.Range(dVMin, dVMax)
-        iCurrDigi = CInt(GetPrecision(sV, 2))
+        iCurrDigi = GetPrecision(sV, 2)
         Me.rangeCurrent.Range = riVolt
         Me.rangeCurrent.FormatMode = NumericFormatMode.CreateSimpleDoubleMode(iCurrDigi)
         rangeCurrent.CoercionInterval = 1 / Math.Pow(10, iCurrDigi)
@@ -336,15 +336,15 @@ Public Class MainForm1
         dVMin = Double.Parse(oConn.getCmd("RES? MIN"), System.Globalization.CultureInfo.InvariantCulture)
         riVolt = New NationalInstruments.UI.Range(dVMin, dVMax)
         Me.rangeResister.Range = riVolt
-        iResDigi = CInt(GetPrecision(sV, 2))
+        iResDigi = GetPrecision(sV, 2)
         Me.rangeResister.FormatMode = NumericFormatMode.CreateSimpleDoubleMode(iResDigi + 1)
         rangeResister.CoercionInterval = 1 / Math.Pow(10, iResDigi + 1)
         Me.rangeResister.Value = Double.Parse(oConn.getCmd("RES?"), System.Globalization.CultureInfo.InvariantCulture)
 
         ' A switch is on only for a reply of exactly "1".
-        swOutput.Value = IIf(oConn.getCmd(cmdQryOutp) = "1", True, False)
-        swBleeder.Value = IIf(oConn.getCmd(cmdQryConfBleederStat) = "1", True, False)
-        swBuzzer.Value = IIf(oConn.getCmd(cmdQryConfBeepStat) = "1", True, False)
+        swOutput.Value = (oConn.getCmd(cmdQryOutp) = "1")
+        swBleeder.Value = (oConn.getCmd(cmdQryConfBleederStat) = "1")
+        swBuzzer.Value = (oConn.getCmd(cmdQryConfBeepStat) = "1")
 
         ' Replies convert implicitly to Integer, so a non-numeric reply throws here.
         Dim iV As Integer = oConn.getCmd(cmdQryConfVoltCtrl)
@@ -486,7 +486,7 @@ Public Class MainForm1
                     iCount = iCount + 1
                 Case 4
                     ' set switch base on output status
-                    swOutput.Value = IIf(oConn.getCmd(cmdQryOutp) = "1", True, False)
+                    swOutput.Value = (oConn.getCmd(cmdQryOutp) = "1")
                     ' bOutputMode follows the instrument here, so the power-on dialog's output
                     ' warning reflects the last poll and not only switch clicks.
                     bOutputMode = swOutput.Value
@@ -715,7 +715,7 @@ Public Class MainForm1
         txtSendBuffer.Text = cmdSetRes + rangeResister.Value.ToString(System.Globalization.CultureInfo.InvariantCulture)
     End Sub
 
-    Public Sub menuAbount()
+    Public Sub menuAbout()
         Dim oAbout As New AboutBoxPSW()
         Dim bFlag As Boolean = False
         If TimerQuery.Enabled Then
@@ -728,7 +728,7 @@ Public Class MainForm1
     End Sub
 
     Private Sub btnAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbout.Click
-        menuAbount()
+        menuAbout()
     End Sub
 
     Private Sub btnScriptEditor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScriptEditor.Click
@@ -776,7 +776,6 @@ Public Class MainForm1
     ''' shows, and one instance is reused.
     ''' </summary>
     Private Sub btnDataLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDataLog.Click
-        Dim bFlag As Boolean = False
         DataLogDisable(False)
         If oDataLog Is Nothing Then
             oDataLog = New frmDataLog(Me, oConn)

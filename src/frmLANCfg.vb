@@ -113,7 +113,7 @@ Public Class frmLANCfg
                 ' With the output on, the radio is put back to the last state sent or read.
                 ' iLanEnable must therefore always hold that state, and each branch that sends a
                 ' command updates it.
-                Me.rdoLanEnable.Checked = IIf(iLanEnable = 1, True, False)
+                Me.rdoLanEnable.Checked = (iLanEnable = 1)
             End If
         End If
     End Sub
@@ -125,7 +125,7 @@ Public Class frmLANCfg
                 oConn.sendCmd(cmdSetCommEnableLan & " 0" & ",LAN")
                 Me.iLanEnable = 0
             Else
-                Me.rdoLanDisable.Checked = IIf(iLanEnable = 0, True, False)
+                Me.rdoLanDisable.Checked = (iLanEnable = 0)
             End If
         End If
     End Sub
@@ -136,7 +136,7 @@ Public Class frmLANCfg
                 Me.oConn.sendCmd(cmdSetCommLanDhcp & " 1")
                 Me.iLanDHCP = 1
             Else
-                Me.rdoDHCPEnable.Checked = IIf(iLanDHCP = 1, True, False)
+                Me.rdoDHCPEnable.Checked = (iLanDHCP = 1)
             End If
         End If
     End Sub
@@ -147,7 +147,7 @@ Public Class frmLANCfg
                 Me.oConn.sendCmd(cmdSetCommLanDhcp & " 0")
                 Me.iLanDHCP = 0
             Else
-                Me.rdoDHCPDisable.Checked = IIf(iLanDHCP = 0, True, False)
+                Me.rdoDHCPDisable.Checked = (iLanDHCP = 0)
             End If
         End If
     End Sub
@@ -178,7 +178,7 @@ Public Class frmLANCfg
                 Me.oConn.sendCmd(cmdSetCommEnableSock & " 1")
                 Me.iSocket = 1
             Else
-                Me.rdoSocketEnable.Checked = IIf(iSocket = 1, True, False)
+                Me.rdoSocketEnable.Checked = (iSocket = 1)
             End If
         End If
     End Sub
@@ -189,7 +189,7 @@ Public Class frmLANCfg
                 Me.oConn.sendCmd(cmdSetCommEnableSock & " 0")
                 Me.iSocket = 0
             Else
-                Me.rdoSocketDisable.Checked = IIf(iSocket = 0, True, False)
+                Me.rdoSocketDisable.Checked = (iSocket = 0)
             End If
         End If
     End Sub
@@ -200,7 +200,7 @@ Public Class frmLANCfg
                 Me.oConn.sendCmd(cmdSetCommEnableWeb & " 1")
                 Me.iWeb = 1
             Else
-                Me.rdoWebEnable.Checked = IIf(iWeb = 1, True, False)
+                Me.rdoWebEnable.Checked = (iWeb = 1)
             End If
         End If
     End Sub
@@ -211,7 +211,7 @@ Public Class frmLANCfg
                 Me.oConn.sendCmd(cmdSetCommEnableWeb & " 0")
                 Me.iWeb = 0
             Else
-                Me.rdoWebDisable.Checked = IIf(iWeb = 0, True, False)
+                Me.rdoWebDisable.Checked = (iWeb = 0)
             End If
         End If
     End Sub
@@ -222,7 +222,7 @@ Public Class frmLANCfg
                 Me.oConn.sendCmd(cmdSetCommLanWebPact & " 1")
                 Me.iPassword = 1
             Else
-                Me.rdoPasswordEnable.Checked = IIf(iPassword = 1, True, False)
+                Me.rdoPasswordEnable.Checked = (iPassword = 1)
             End If
         End If
     End Sub
@@ -233,7 +233,7 @@ Public Class frmLANCfg
                 Me.oConn.sendCmd(cmdSetCommLanWebPact & " 0")
                 Me.iPassword = 0
             Else
-                Me.rdoPasswordDisable.Checked = IIf(iPassword = 0, True, False)
+                Me.rdoPasswordDisable.Checked = (iPassword = 0)
             End If
         End If
     End Sub

@@ -9,8 +9,8 @@ Public Class frmDataLog
     Private dCurr() As Double
     Private dSeq() As Double
     Private dLoop() As Double
-    Private iDataIdx As Double = 0
-    Private iTotIdx As Double = 0
+    Private iDataIdx As Integer = 0
+    Private iTotIdx As Integer = 0
     Private bSequence As Boolean = False
 
     ''' <summary>
@@ -136,10 +136,10 @@ Public Class frmDataLog
         iDataIdx = 0
         ' Arrays start with two zeroed slots. Each tick writes at iDataIdx and then grows the
         ' upper bound to iDataIdx, so one unwritten slot always trails the last sample.
-        ReDim dVol(CInt(iDataIdx + 1))
-        ReDim dCurr(CInt(iDataIdx + 1))
-        ReDim dSeq(CInt(iDataIdx + 1))
-        ReDim dLoop(CInt(iDataIdx + 1))
+        ReDim dVol(iDataIdx + 1)
+        ReDim dCurr(iDataIdx + 1)
+        ReDim dSeq(iDataIdx + 1)
+        ReDim dLoop(iDataIdx + 1)
         iTotIdx = iDataIdx
         lstDataLog.Items.Clear()
         btnSaveDataLog.Enabled = False
@@ -216,17 +216,17 @@ Public Class frmDataLog
             dSTmp = 0
             dLTmp = 0
         End If
-        dVol(CInt(iDataIdx)) = dVTmp
-        dCurr(CInt(iDataIdx)) = dATmp
-        dSeq(CInt(iDataIdx)) = dSTmp
-        dLoop(CInt(iDataIdx)) = dLTmp
+        dVol(iDataIdx) = dVTmp
+        dCurr(iDataIdx) = dATmp
+        dSeq(iDataIdx) = dSTmp
+        dLoop(iDataIdx) = dLTmp
         iDataIdx += 1
         ' After n samples the upper bound is n. For example, 3 ticks give 4 slots, with the last
         ' one still zero, so the next tick has a slot to write into.
-        ReDim Preserve dVol(CInt(iDataIdx))
-        ReDim Preserve dCurr(CInt(iDataIdx))
-        ReDim Preserve dSeq(CInt(iDataIdx))
-        ReDim Preserve dLoop(CInt(iDataIdx))
+        ReDim Preserve dVol(iDataIdx)
+        ReDim Preserve dCurr(iDataIdx)
+        ReDim Preserve dSeq(iDataIdx)
+        ReDim Preserve dLoop(iDataIdx)
         ' iTotIdx holds the sample count. Record, Load and Save treat a value above 0 as "data
         ' present".
         iTotIdx = iDataIdx
@@ -297,7 +297,7 @@ Public Class frmDataLog
     ''' This handler does not test Checked, so it also runs when the radio is unchecked. Other
     ''' cursors appear only if their waveform check box is ticked.
     ''' </summary>
-    Private Sub rdoGraphMode3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles V_Cursor_Mode.CheckedChanged
+    Private Sub V_Cursor_Mode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles V_Cursor_Mode.CheckedChanged
         InitCursor(False)
         VCursor1.Visible = True
         VCursor1.HorizontalCrosshairMode = CursorCrosshairMode.Intersection
@@ -319,7 +319,7 @@ Public Class frmDataLog
         WaveformGraph1.InteractionMode = GraphInteractionModes.DragCursor
     End Sub
 
-    Private Sub rdoGraphMode4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles A_Cursor_Mode.CheckedChanged
+    Private Sub A_Cursor_Mode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles A_Cursor_Mode.CheckedChanged
         InitCursor(False)
         ACursor2.Visible = True
         ACursor2.HorizontalCrosshairMode = CursorCrosshairMode.Intersection
@@ -341,7 +341,7 @@ Public Class frmDataLog
         WaveformGraph1.InteractionMode = GraphInteractionModes.DragCursor
     End Sub
 
-    Private Sub rdoGraphMode5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Seq_Cursor_Mode.CheckedChanged
+    Private Sub Seq_Cursor_Mode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Seq_Cursor_Mode.CheckedChanged
         InitCursor(False)
         SeqCursor3.Visible = True
         SeqCursor3.HorizontalCrosshairMode = CursorCrosshairMode.Intersection
@@ -362,7 +362,7 @@ Public Class frmDataLog
         WaveformGraph1.InteractionModeDefault = GraphDefaultInteractionMode.ZoomX
         WaveformGraph1.InteractionMode = GraphInteractionModes.DragCursor
     End Sub
-    Private Sub rdoGraphMode6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Loop_Cursor_Mode.CheckedChanged
+    Private Sub Loop_Cursor_Mode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Loop_Cursor_Mode.CheckedChanged
         InitCursor(False)
         LoopCursor4.Visible = True
         LoopCursor4.HorizontalCrosshairMode = CursorCrosshairMode.Intersection
@@ -430,7 +430,6 @@ Public Class frmDataLog
     Private Sub btnSaveDataLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDataLog.Click
         If iTotIdx > 0 Then
             Dim fBrowser As New FolderBrowserDialog
-            Dim strDefPath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
             If My.Settings.LogDir <> "" Then
                 fBrowser.SelectedPath = My.Settings.LogDir
             Else
@@ -499,7 +498,6 @@ Public Class frmDataLog
         Dim strResult As String
         Dim i As Integer
         Dim lLines As Long
-        Dim strArray(,) As String = New String(1, 1) {}
         Dim strArrayLine(), strArrayData() As String
         If System.IO.File.Exists(strfilename) Then
             Dim sr As StreamReader = File.OpenText(strfilename)
@@ -575,7 +573,6 @@ Public Class frmDataLog
     End Sub
     Private Function GetPrintPageEventHandler() As Printing.PrintPageEventHandler
         Dim pageToPrint As New Printing.PrintPageEventHandler(AddressOf PrintPageEntireGraph)
-        pageToPrint = New Printing.PrintPageEventHandler(AddressOf PrintPageEntireGraph)
         Return pageToPrint
     End Function
     Private Sub btnPrintDataLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintDataLog.Click
@@ -611,14 +608,14 @@ Public Class frmDataLog
     ''' <summary>
     ''' Each waveform check box toggles its plot, axis, cursor and cursor-mode radio together.
     ''' </summary>
-    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Loop_Waveform_Check.CheckedChanged
+    Private Sub Loop_Waveform_Check_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Loop_Waveform_Check.CheckedChanged
         WaveformPlot4.Visible = Loop_Waveform_Check.Checked
         YAxisLoop.Visible = Loop_Waveform_Check.Checked
         LoopCursor4.Visible = Loop_Waveform_Check.Checked
         Loop_Cursor_Mode.Enabled = Loop_Waveform_Check.Checked
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Seq_Waveform_Check.CheckedChanged
+    Private Sub Seq_Waveform_Check_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Seq_Waveform_Check.CheckedChanged
         WaveformPlot3.Visible = Seq_Waveform_Check.Checked
         YAxisSeq.Visible = Seq_Waveform_Check.Checked
         Seq_Cursor_Mode.Enabled = Seq_Waveform_Check.Checked
@@ -626,7 +623,7 @@ Public Class frmDataLog
         Seq_Cursor_Mode.Enabled = Seq_Waveform_Check.Checked
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles V_Waveform_Check.CheckedChanged
+    Private Sub V_Waveform_Check_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles V_Waveform_Check.CheckedChanged
         YAxis1.Visible = V_Waveform_Check.Checked
         WaveformPlot1.Visible = V_Waveform_Check.Checked
         V_Cursor_Mode.Enabled = V_Waveform_Check.Checked
@@ -634,7 +631,7 @@ Public Class frmDataLog
         LabelV.Visible = V_Waveform_Check.Checked
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles A_Waveform_Check.CheckedChanged
+    Private Sub A_Waveform_Check_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles A_Waveform_Check.CheckedChanged
         YAxis2.Visible = A_Waveform_Check.Checked
         WaveformPlot2.Visible = A_Waveform_Check.Checked
         A_Cursor_Mode.Enabled = A_Waveform_Check.Checked

@@ -124,7 +124,6 @@ Public Class frmVISAConn
             ' Any write or read failure resets the form to the disconnected state, so getCmd
             ' then returns an empty string.
             DevClose()
-        Finally
         End Try
     End Sub
 
@@ -152,7 +151,6 @@ Public Class frmVISAConn
             bDevConnected = False
             MsgBox("Please Check Device is connected! " & vbNewLine & " Restart device and try again" & vbNewLine & "Caused by " & exp.Message, MsgBoxStyle.Critical)
             DevClose()
-        Finally
         End Try
 
     End Function
@@ -259,8 +257,6 @@ Public Class frmVISAConn
 
 
     Private Sub DoCheckConnection(ByVal sConnStr As String)
-        Dim comInvalidCast As System.InvalidCastException
-        Dim excError As System.Exception
         ' This forces doQuery to set up termination again on the new session.
         bTermChar = False
 
@@ -308,9 +304,9 @@ Public Class frmVISAConn
                     bDevConnected = False
                     iConnedMode = 0
                 End If
-            Catch comInvalidCast
+            Catch comInvalidCast As System.InvalidCastException
                 MessageBox.Show("Resource selected must be a message-based session")
-            Catch excError
+            Catch excError As System.Exception
                 If InStr(visaResourceNameTextBox.Text, "TCP") > 0 Then
                     MsgBox("Please try to connect the product to PC by USB port." & vbNewLine & "Config the PSW function as below:" & vbNewLine & "F-21: 2 (USB-CDC)" & vbNewLine & "F-22: 2 (USB-CDC)" & vbNewLine + "Restart the Application software." & vbNewLine & "Config the LAN setting by the [LAN Config] form.", MsgBoxStyle.Information)
                 Else
